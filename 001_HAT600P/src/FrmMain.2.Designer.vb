@@ -54,4 +54,38 @@ Partial Public Class FrmMain
     Friend WithEvents Warn2 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents NewToolStripButton As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents HAT600PBIToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAT600PIToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAT600PBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAT600PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAT600PSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAT660BIToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAT660BToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAT660SToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAT600PBIToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAT600PIToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAT600PBToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAT600PToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAT600PSToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 繁体中文ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents TimerMain As System.Windows.Forms.Timer
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
+    Friend WithEvents IpAddr1 As UserControl.IpAddr
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Private components As System.ComponentModel.IContainer
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
 End Class

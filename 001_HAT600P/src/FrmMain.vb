@@ -281,12 +281,11 @@ Partial Public Class FrmMain
                 ToolStripTextBox4.Text = fileName
                 ToolStripLabel4.Visible = True
                 ToolStripTextBox4.Visible = True
-                ' The HAT600P family saves through Common.SaveFile, and every other model saves
-                ' through the current controller object. On failure the path is cleared and
-                ' hidden, so the box never keeps a path that was not written.
+                ' Both families save through the current controller object. On failure the path
+                ' is cleared and hidden, so the box never keeps a path that was not written.
                 Select Case Define.InitValue(0)
                     Case "HAT600PBI", "HAT600PI", "HAT600PB", "HAT600P", "HAT600PS"
-                        If Common.SaveFile(ToolStripTextBox4.Text) = True Then
+                        If Define.CurrentContr.SaveFile(ToolStripTextBox4.Text) = True Then
                             ' 64 + 0 is MsgBoxStyle.Information with OkOnly; 48 + 0 on the failure
                             ' branch is Exclamation with OkOnly.
                             MsgBox(Common.Info(Parameter.info_Text.文件保存成功), 64 + 0, Common.Info(Parameter.info_Text.保存))
@@ -494,4 +493,84 @@ Partial Public Class FrmMain
         LoadTree()
     End Sub
 
+    Private Sub 繁体中文ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 繁体中文ToolStripMenuItem.Click
+        NorleNix.Common.Language = NorleNix.Common._Language.Chinese_T
+        ChangeLanguage()
+        TreeView1.Nodes(0).Expand()
+        TreeView1.SelectedNode = TreeView1.Nodes(0)
+
+        Define.Config_string.控制器描述1 = ""
+        Define.Config_string.控制器描述2 = ""
+        Define.Config_string.控制器描述3 = ""
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Joins the framework to this window, starts from the default configuration and restores the
+    ''' settings of the last run.
+    ''' </summary>
+    Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Common.Frm_MDI = Me
+        Common.TopLable = Label1
+        Common.LableModeName = Label2
+        Common.RegisterInfo(GetType(Parameter.info_Text), Parameter.info_Text_C, Parameter.info_Text_TW, Parameter.info_Text_E)
+        IndataConfig_Init()
+        Define.IndataConfig = Define.InitConfig.Clone()
+
+        Common.Language = My.Settings.Language
+        Common._BaudRate = My.Settings.BaudRate
+        Common._Parity = My.Settings.Parity
+        Common.ModAddr = My.Settings.ModAddr
+        Define.InitValue(0) = My.Settings.ModName
+        Define.InitValue(1) = My.Settings.Language
+        Define.InitValue(2) = My.Settings.ComPort
+        Define.InitValue(3) = My.Settings.User1
+        Define.InitValue(4) = My.Settings.User2
+        Define.InitValue(5) = My.Settings.Admin
+        ModAddrToolStripComboBox.Text = Common.ModAddr
+        ChangeLanguage()
+        TmrAlarm.Start()
+    End Sub
+
+    Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        My.Settings.Language = Common.Language
+        My.Settings.BaudRate = Common._BaudRate
+        My.Settings.Parity = Common._Parity
+        My.Settings.ModAddr = Common.ModAddr
+        My.Settings.ModName = Define.InitValue(0)
+        My.Settings.ComPort = Define.InitValue(2)
+        My.Settings.User1 = Define.InitValue(3)
+        My.Settings.User2 = Define.InitValue(4)
+        My.Settings.Admin = Define.InitValue(5)
+        If Define.COM.IsOpen Then Define.COM.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The current controller builds the tree in the current language.
+    ''' </summary>
+    Private Sub LoadTree()
+        If Define.CurrentContr IsNot Nothing Then Define.CurrentContr.LoadTree(TreeView1)
+    End Sub
+
+    Private Sub _ChangeTreeview()
+        LoadTree()
+    End Sub
+
+    Private CycleBusy As Boolean
+
+    ''' <summary>
+    ''' One step of the controller's cycle. A step still running, or its message box, is not entered again.
+    ''' </summary>
+    Public Sub ComTimer_Handler()
+        If CycleBusy Or Define.CurrentContr Is Nothing Then Exit Sub
+        CycleBusy = True
+        Try
+            Define.CurrentContr.Main_Cycle()
+        Finally
+            CycleBusy = False
+        End Try
+    End Sub
 End Class

@@ -1,4 +1,4 @@
-Imports SmartGen
+Imports NorleNix
 
 Public Class Frm_ATS
     Private Sub Frm_Timers_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
@@ -23,12 +23,12 @@ Public Class Frm_ATS
 
         ' Only the stored index is saved, so the three language arrays for each combo must keep
         ' the same order and length.
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.Chinese_s Then
             ComboBox1.Items.AddRange(HAT600P.Parameter.ATSType_C)
             ComboBox2.Items.AddRange(HAT600P.Parameter.BreakAction_C)
             ComboBox4.Items.AddRange(HAT600P.Parameter.ATSPowerType_C)
             ComboBox5.Items.AddRange(Parameter.ATSZTZF_C)
-        ElseIf Common.Language = Common._Language.Taiwan Then
+        ElseIf Common.Language = Common._Language.Chinese_T Then
             ComboBox1.Items.AddRange(HAT600P.Parameter.ATSType_TW)
             ComboBox2.Items.AddRange(HAT600P.Parameter.BreakAction_TW)
             ComboBox4.Items.AddRange(HAT600P.Parameter.ATSPowerType_TW)
@@ -132,7 +132,7 @@ Public Class Frm_ATS
     ''' Any language other than Chinese or Taiwan falls through to English.
     ''' </summary>
     Private Sub Linguister()
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.Chinese_s Then
             GroupBox2.Text = "基本设置"
             Label1.Text = "开关类型"
             Label2.Text = "强制分断动作"
@@ -162,7 +162,7 @@ Public Class Frm_ATS
             Label8.Text = "停止时间"
 
 
-        ElseIf Common.Language = Common._Language.Taiwan Then
+        ElseIf Common.Language = Common._Language.Chinese_T Then
             GroupBox2.Text = "基本設置"
             Label1.Text = "開關類型"
             Label2.Text = "强制分斷動作"

@@ -17,7 +17,7 @@ Public Class Frm_DateTime_1
 
         ' If the language matches none of these branches, the designer's Simplified Chinese text
         ' stays in place.
-        If NorleNix.Common.Language = NorleNix.Common._Language._简体中文 Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.Chinese_s Then
             Groupbox11.Text = "日期/时间 "
             Groupbox12.Text = "设置模块日期/时间"
             LblC_11.Text = "日期 "
@@ -56,7 +56,7 @@ Public Class Frm_DateTime_1
             Button8.Text = "设置"
             Button9.Text = "设置"
 
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language._繁体中文 Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.Chinese_T Then
             Groupbox11.Text = "日期/時間 "
             Groupbox12.Text = "設置模塊日期/時間"
             LblC_11.Text = "日期 "
@@ -92,7 +92,7 @@ Public Class Frm_DateTime_1
             Button7.Text = "設置"
             Button8.Text = "設置"
             Button9.Text = "設置"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language._English Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.English Then
             Groupbox11.Text = "Date/Time "
             Groupbox12.Text = "Set Value"
             LblC_11.Text = "Date "

@@ -1,4 +1,4 @@
-Imports SmartGen.Common
+Imports NorleNix.Common
 
 Public Class Frm_Delay
 
@@ -43,13 +43,13 @@ Public Class Frm_Delay
     End Sub
     Private Sub Linguister()
         ' Any other language falls back to English.
-        If Language = _Language.中文 Then
+        If Language = _Language.Chinese_s Then
             GroupBox1.Text = "交流电延时"
             EditConfig_1.CName = "S1电压正常延时"
             EditConfig_2.CName = "S1电压异常延时"
             EditConfig_3.CName = "S2电压正常延时"
             EditConfig_4.CName = "S2电压异常延时"
-        ElseIf Language = _Language.繁体 Then
+        ElseIf Language = _Language.Chinese_T Then
             GroupBox1.Text = "交流電延時"
             EditConfig_1.CName = "S1電壓正常延時"
             EditConfig_2.CName = "S1電壓异常延時"

@@ -164,7 +164,7 @@ Public Class Frm_Load
     ''' </summary>
     Private Sub Linguister()
 
-        If Language = _Language.CHN Then
+        If Language = _Language.Chinese_s Then
             ComboBox1.Items.AddRange(Action_OverCurrent_C)
             ComboBox2.Items.AddRange(DelayType_C)
 
@@ -199,7 +199,7 @@ Public Class Frm_Load
             Label4.Text = "延时时间"
             Label5.Text = "---"
 
-        ElseIf Language = _Language.TW Then
+        ElseIf Language = _Language.Chinese_T Then
             ComboBox1.Items.AddRange(Action_OverCurrent_TW)
             ComboBox2.Items.AddRange(DelayType_TW)
 
@@ -316,7 +316,7 @@ Public Class Frm_Load
                 ' EditConfig_3. With neither set, or a reading at or below the threshold, the
                 ' queue is cleared. The average therefore only covers an unbroken run of overload
                 ' samples.
-                If BitState(BitData(7), 4) = True Then
+                If BitByteN(BitData(7), 4) = True Then
                     Label6.Text = "A相电流:" & RealTimeData(40) & "1路过载电流" & EditConfig_2.CValue & EditConfig_6.CValue & "%"
                     If RealTimeData(40) > ((EditConfig_2.CValue * EditConfig_6.CValue) / 10) Then
                         IDMT(RealTimeData(40), EditConfig_2.CValue, EditConfig_6.CValue, EditConfig_8.CValue)
@@ -324,7 +324,7 @@ Public Class Frm_Load
                     Else
                         queueArray.Clear()
                     End If
-                ElseIf BitState(BitData(7), 5) = True Then
+                ElseIf BitByteN(BitData(7), 5) = True Then
                     Label6.Text = "A相电流:" & RealTimeData(40) & "2路过载电流" & EditConfig_3.CValue & EditConfig_6.CValue & "%"
                     If RealTimeData(40) > (EditConfig_3.CValue * EditConfig_6.CValue) / 10 Then
                         IDMT(RealTimeData(40), EditConfig_3.CValue, EditConfig_6.CValue, EditConfig_8.CValue)

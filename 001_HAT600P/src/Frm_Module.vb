@@ -125,7 +125,7 @@ Public Class Frm_Module
     ''' list every entry twice and shift nothing else.
     ''' </summary>
     Sub Linguister()
-        If Common.Language = Common._Language.中文 Then
+        If Common.Language = Common._Language.Chinese_s Then
             Me.Button1.Text = "开机界面"
             Me.GroupBox7.Text = "模块选项"
             Me.Label1.Text = "模块上电模式"
@@ -141,7 +141,7 @@ Public Class Frm_Module
             Me.ComboBox1.Items.AddRange(Parameter.SDModule_C)
             Me.ComboBox3.Items.AddRange(Parameter.Language_C)
 
-        ElseIf Common.Language = Common._Language.繁体 Then
+        ElseIf Common.Language = Common._Language.Chinese_T Then
             Me.Button1.Text = "開機界面"
             Me.GroupBox7.Text = "模塊選項"
             Me.Label1.Text = "模塊上電模式"

@@ -1,4 +1,4 @@
-Imports SmartGen.Common
+Imports NorleNix.Common
 
 Public Class Frm_Network
     Private Sub Frm_Net_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
@@ -47,12 +47,12 @@ Public Class Frm_Network
 
             ' Hex drops leading zeros, so the result is padded and cut to two digits: 10 gives
             ' "A", then "00A", then "0A". Values above 255 keep only the low two digits.
-            MAC1.Text = Right("00" & Hex(IndataConfig(282)), 2)
-            MAC2.Text = Right("00" & Hex(IndataConfig(283)), 2)
-            MAC3.Text = Right("00" & Hex(IndataConfig(284)), 2)
-            MAC4.Text = Right("00" & Hex(IndataConfig(285)), 2)
-            MAC5.Text = Right("00" & Hex(IndataConfig(286)), 2)
-            MAC6.Text = Right("00" & Hex(IndataConfig(287)), 2)
+            MAC1.Text = Strings.Right("00" & Hex(IndataConfig(282)), 2)
+            MAC2.Text = Strings.Right("00" & Hex(IndataConfig(283)), 2)
+            MAC3.Text = Strings.Right("00" & Hex(IndataConfig(284)), 2)
+            MAC4.Text = Strings.Right("00" & Hex(IndataConfig(285)), 2)
+            MAC5.Text = Strings.Right("00" & Hex(IndataConfig(286)), 2)
+            MAC6.Text = Strings.Right("00" & Hex(IndataConfig(287)), 2)
 
             ' Called directly because setting Checked to the value it already holds raises no
             ' CheckedChanged, and Panel2 would then keep its old Enabled state.
@@ -105,7 +105,7 @@ Public Class Frm_Network
     ''' Any language other than CHN or TWN gets English labels.
     ''' </summary>
     Sub Linguister()
-        If Language = _Language.CHN Then
+        If Language = _Language.Chinese_s Then
             CheckBox1.Text = "网络通信"
             Label5.Text = "IP地址"
             Label2.Text = "子网掩码"
@@ -113,7 +113,7 @@ Public Class Frm_Network
             Label3.Text = "DNS地址"
             Label4.Text = "MAC地址"
 
-        ElseIf Language = _Language.TWN Then
+        ElseIf Language = _Language.Chinese_T Then
             CheckBox1.Text = "網絡通信"
             Label5.Text = "IP地址"
             Label2.Text = "子網掩碼"

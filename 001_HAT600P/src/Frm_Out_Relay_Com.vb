@@ -40,7 +40,7 @@ Public Class Frm_Out_Relay_Com
         ComboBox12.Items.Clear()
 
         ' Any language other than the two Chinese ones falls back to English.
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.Chinese_s Then
             GroupBox3.Text = "自定义组合输出配置内容"
 
             ComboBox1.Items.AddRange(OutputItem_C)
@@ -57,7 +57,7 @@ Public Class Frm_Out_Relay_Com
             ComboBox10.Items.AddRange(Parameter.OutputAndAV_C)
             ComboBox12.Items.AddRange(Parameter.OutputAndAV_C)
 
-        ElseIf Common.Language = Common._Language.Tradition_Chinese Then
+        ElseIf Common.Language = Common._Language.Chinese_T Then
             GroupBox3.Text = "自定義組合輸出配置內容"
             ComboBox1.Items.AddRange(OutputItem_TW)
             ComboBox3.Items.AddRange(OutputItem_TW)

@@ -1,4 +1,4 @@
-Imports SmartGen.Common
+Imports NorleNix.Common
 
 Partial Public Class frmAdjust
     Inherits System.Windows.Forms.Form

@@ -1,5 +1,5 @@
-Imports SmartGen.Common
-Imports SmartGen.SharedFun
+Imports NorleNix.Common
+Imports NorleNix.SharedFun
 Partial Public Class frm_Adjust
     Inherits System.Windows.Forms.Form
 
@@ -40,7 +40,7 @@ Partial Public Class frm_Adjust
 
 
     Private Sub Linguister()
-        If Language = _Language.Chinese Then
+        If Language = _Language.Chinese_s Then
             GroupBox1.Text = "数据校准"
             GroupBox2.Text = "S1"
             Button1.Text = "设置"
@@ -84,7 +84,7 @@ Partial Public Class frm_Adjust
             Button26.Text = "设置"
             Button50.Text = "恢复默认校准值"
 
-        ElseIf Language = _Language.Chinese_Traditional Then
+        ElseIf Language = _Language.Chinese_T Then
             GroupBox1.Text = "數據校準"
             GroupBox2.Text = "S1"
             Button1.Text = "設置"

@@ -1,4 +1,4 @@
-Imports SmartGen
+Imports NorleNix
 Partial Public Class frm_Adjust
     Inherits System.Windows.Forms.Form
 

@@ -32,7 +32,7 @@ Public Class HAT660
         ' changes only the display text. TreeViewEvents switches on e.Node.Name, so keys must stay
         ' identical across the three branches.
         Select Case Common.Language
-            Case Common._Language.cn
+            Case Common._Language.Chinese_s
                 TV.Nodes.Add("模块配置", "模块配置")
                 TreeNodeCol = TV.Nodes("模块配置").Nodes
                 TreeNodeCol.Add("交流设置", "交流设置")
@@ -85,7 +85,7 @@ Public Class HAT660
                 TreeNodeCol.Add("日期/时间及累计数据", "日期/时间及累计数据")
                 TreeNodeCol.Add("通讯设置", "通讯设置")
                 TreeNodeCol = Nothing
-            Case Common._Language.tw
+            Case Common._Language.Chinese_T
                 TV.Nodes.Add("模块配置", "模塊配置")
                 TreeNodeCol = TV.Nodes("模块配置").Nodes
                 TreeNodeCol.Add("交流设置", "交流設置")

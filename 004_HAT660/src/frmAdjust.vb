@@ -1,4 +1,4 @@
-Imports SmartGen
+Imports NorleNix
 
 Partial Public Class frmAdjust
     Inherits System.Windows.Forms.Form

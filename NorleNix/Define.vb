@@ -1,7 +1,7 @@
-Imports SmartGen
+Imports NorleNix
 Imports System.IO.Ports
 
-Module Define
+Public Module Define
     Public IFWriteContrPassword As Boolean '是否写控制器密码
 
     Public SoftPassword As UInt16 = &H13E
