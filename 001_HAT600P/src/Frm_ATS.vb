@@ -2,7 +2,11 @@ Imports NorleNix
 
 Public Class Frm_ATS
     Private Sub Frm_Timers_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
-
+        If Common.ReadValueFlag Then
+            ReadValue()
+        Else
+            WriteValue()
+        End If
     End Sub
 
     ''' <summary>

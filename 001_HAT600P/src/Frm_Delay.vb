@@ -3,7 +3,11 @@ Imports NorleNix.Common
 Public Class Frm_Delay
 
     Private Sub Frm_Delay_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
-
+        If ReadValueFlag Then
+            ReadValue()
+        Else
+            WriteValue()
+        End If
     End Sub
 
     ''' <summary>

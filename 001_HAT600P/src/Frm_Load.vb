@@ -24,7 +24,12 @@ Public Class Frm_Load
 
 #End Region
     Private Sub Frm_Load_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
-
+        If ReadValueFlag = True Then
+            ReadValue()
+            ChangeUI()
+        Else
+            WriteValue()
+        End If
     End Sub
 
     Private Sub Frm_Load_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

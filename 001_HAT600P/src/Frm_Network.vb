@@ -2,7 +2,11 @@ Imports NorleNix.Common
 
 Public Class Frm_Network
     Private Sub Frm_Net_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
-
+        If ReadValueFlag Then
+            ReadValue()
+        Else
+            WriteValue()
+        End If
     End Sub
 
     Private Sub Frm_Net_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

@@ -2,6 +2,12 @@ Imports NorleNix
 
 Public Class Frm_Out_Relay_Com
     Private Sub Frm_Out_Relay_Com_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If ReadValueFlag = True Then
+            initUI()
+            ReadValue()
+        Else
+            WriteValue()
+        End If
     End Sub
 
     Private Sub Frm_Out_Relay_Com_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

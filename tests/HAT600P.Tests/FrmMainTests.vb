@@ -2,14 +2,6 @@
 ''' The main window: it opens, switches language, keeps the choice, shows About and exits.
 ''' </summary>
 Public Class FrmMainTests
-    Private Function OpenMain() As FrmMain
-        StartProgram()
-        Dim main As New FrmMain
-        main.Show()
-        Application.DoEvents()
-        Return main
-    End Function
-
     <Fact>
     Public Sub OpensWithMenusToolStripTreeAndStatusBar()
         Dim main As FrmMain = OpenMain()
@@ -46,9 +38,9 @@ Public Class FrmMainTests
     <Fact>
     Public Sub AboutOpensAndExitCloses()
         Dim main As FrmMain = OpenMain()
-        Dim title As String = ""
-        Assert.True(WhileDialogOpen(Of frmAbout)(Sub() main.AboutToolStripMenuItem.PerformClick(), Sub(f) title = f.Text))
-        Assert.Contains("HAT600P", title)
+        Dim shown As List(Of String) = Dialogs(Sub() main.AboutToolStripMenuItem.PerformClick())
+        Assert.StartsWith("frmAbout:", Assert.Single(shown))
+        Assert.EndsWith("HAT600P", shown(0))
         main.ExitToolStripMenuItem.PerformClick()
         Assert.True(main.IsDisposed)
     End Sub

@@ -14,6 +14,35 @@ Public Module Program
     End Sub
 
     ''' <summary>
+    ''' The program as a user starts it: its main window open.
+    ''' </summary>
+    Public Function OpenMain() As FrmMain
+        StartProgram()
+        Dim main As New FrmMain
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ''' <summary>
+    ''' Opens a page as the tree does: a maximized child of the main window.
+    ''' </summary>
+    Public Function OpenPage(Of T As {Form, New})(ByVal main As FrmMain, Optional ByVal tag As String = Nothing) As T
+        Dim page As New T With {.Tag = tag, .MdiParent = main, .WindowState = FormWindowState.Maximized}
+        Common.fr = page
+        page.Show()
+        Application.DoEvents()
+        Return page
+    End Function
+
+    ''' <summary>
+    ''' A click on a control that has no PerformClick.
+    ''' </summary>
+    Public Sub ClickOn(ByVal target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
     ''' The program's settings (MySettings.Default).
     ''' </summary>
     Public Function Settings() As Configuration.ApplicationSettingsBase
@@ -21,25 +50,28 @@ Public Module Program
     End Function
 
     ''' <summary>
-    ''' Runs the action while a modal dialog of type T is open, then closes the dialog.
+    ''' Runs the action and answers every modal dialog it opens (message boxes too) with the given
+    ''' result. Returns what each showed: a message box's text, or a form's type name and title.
     ''' </summary>
-    Public Function WhileDialogOpen(Of T As Form)(ByVal open As Action, ByVal look As Action(Of T)) As Boolean
-        Dim seen As Boolean = False
-        Dim tmr As New Timer With {.Interval = 200}
+    Public Function Dialogs(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim tmr As New Timer With {.Interval = 100}
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms
-                                     If TypeOf f Is T Then
-                                         tmr.Stop()
-                                         seen = True
-                                         look(f)
-                                         f.Close()
+                                     If f.Modal And Not f.Disposing Then
+                                         Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                         seen.Add(If(text Is Nothing, f.GetType().Name & ":" & f.Text, CStr(text.GetValue(f))))
+                                         f.DialogResult = answer
                                          Exit For
                                      End If
                                  Next
                              End Sub
         tmr.Start()
-        open()
-        tmr.Stop()
+        Try
+            action()
+        Finally
+            tmr.Stop()
+        End Try
         Return seen
     End Function
 End Module
