@@ -34,7 +34,7 @@ Public Module Define
     Public InData() As UInt16
     'cancelflag==1 can not send rz/ff data
     Public CancelFlag As Byte = 1 'cancelflag==0,can send data
-    Public JZCSData() As UInt16 '机组参数采集
+    Public JZCSData(41) As UInt16 '机组参数采集
     Public JZSJData() As UInt16
     Public JZDataBuf() As UInt16
     Public WriteModaddr As Byte = 0

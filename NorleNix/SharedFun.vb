@@ -11,6 +11,16 @@ Public Module SharedFun
         Return ((b >> n) And 1) = 1
     End Function
 
+    ''' <summary>A 16-bit word read as signed (65535 is -1).</summary>
+    Public Function Cint16(ByVal value As UInt16) As Short
+        Return BitConverter.ToInt16(BitConverter.GetBytes(value), 0)
+    End Function
+
+    ''' <summary>A signed value as its 16-bit word (-1 is 65535).</summary>
+    Public Function Cuint16(ByVal value As Integer) As UInt16
+        Return value And &HFFFF
+    End Function
+
     ''' <summary>
     ''' Cuts the box's text to at most maxBytes bytes (a Chinese character takes two), keeping the caret.
     ''' </summary>

@@ -13,8 +13,8 @@ Public Class EditConfig_
     ''' <summary>Raised on every change of CValue, from the user or from code.</summary>
     Public Event CValueChange(ByVal sender As Object, ByVal e As EventArgs)
 
-    Private ReadOnly LblName As New Label With {.AutoSize = False, .Location = New Point(0, 6), .Size = New Size(195, 18)}
-    Private ReadOnly NumValue As New NumericUpDown With {.Size = New Size(80, 21), .TextAlign = HorizontalAlignment.Right}
+    Private ReadOnly LblName As New Label With {.AutoSize = False, .Location = New Point(0, 6), .Size = New Size(165, 18)}
+    Private ReadOnly NumValue As New NumericUpDown With {.Size = New Size(80, 21)}
     Private ReadOnly LblUnit As New Label With {.AutoSize = True}
     Private ReadOnly LblRange As New Label With {.AutoSize = True}
     Private ReadOnly TrkValue As New TrackBar With {.AutoSize = False, .TickStyle = TickStyle.None, .Size = New Size(160, 24)}
@@ -29,7 +29,7 @@ Public Class EditConfig_
 
     Public Sub New()
         Me.Size = New Size(696, 29)
-        Me.Controls.AddRange(New Control() {LblName, NumValue, LblUnit, LblRange, TrkValue, LblView})
+        Me.Controls.AddRange(New Control() {NumValue, TrkValue, LblUnit, LblRange, LblView, LblName})
         AddHandler NumValue.ValueChanged, AddressOf NumValue_ValueChanged
         AddHandler TrkValue.Scroll, AddressOf TrkValue_Scroll
         PlaceControls()

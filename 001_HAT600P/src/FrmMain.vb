@@ -39,7 +39,7 @@ Partial Public Class FrmMain
     ''' Exceptions from ComTimer_Handler are swallowed so a single failing tick does not stop the
     ''' periodic link handling.
     ''' </summary>
-    Public Sub TmrMain_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TmrMain_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerMain.Tick
         Try
             ComTimer_Handler()
         Catch ex As Exception
@@ -193,7 +193,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub Label2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.TextChanged
         ComboBox1.Text = Label2.Text
     End Sub
 
@@ -516,6 +516,9 @@ Partial Public Class FrmMain
         Common.Frm_MDI = Me
         Common.TopLable = Label1
         Common.LableModeName = Label2
+        Common.ProgressBar = ToolStripProgressBar1
+        Common.ExitButton = BtnCancel
+        Common.ChangeTreeview = AddressOf _ChangeTreeview
         Common.RegisterInfo(GetType(Parameter.info_Text), Parameter.info_Text_C, Parameter.info_Text_TW, Parameter.info_Text_E)
         IndataConfig_Init()
         Define.IndataConfig = Define.InitConfig.Clone()
@@ -531,6 +534,10 @@ Partial Public Class FrmMain
         Define.InitValue(4) = My.Settings.User2
         Define.InitValue(5) = My.Settings.Admin
         ModAddrToolStripComboBox.Text = Common.ModAddr
+        ComboBox1.Tag = True
+        NewContr([Enum].Parse(GetType(Enum_ContrName), Define.InitValue(0)), Define.InitValue(0), True)
+        Label2.Text = Common.ContrConfigName
+        ComboBox1.Tag = False
         ChangeLanguage()
         TmrAlarm.Start()
     End Sub
@@ -549,13 +556,59 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' The current controller builds the tree in the current language.
+    ''' The current controller builds the tree in the current language; the calibration node joins
+    ''' it under 模块校准.
     ''' </summary>
     Private Sub LoadTree()
-        If Define.CurrentContr IsNot Nothing Then Define.CurrentContr.LoadTree(TreeView1)
+        Define.CurrentContr.LoadTree(TreeView1)
+        Dim calibration As TreeNode = TreeView1.Nodes("模块校准")
+        calibration.Nodes.Add("数据校准", Choose(Common.Language + 1, "数据校准", "數據校準", "Data Adjust"))
+        calibration.Expand()
     End Sub
 
+    ''' <summary>
+    ''' The configured model follows the monitored one, and the tree is built for it.
+    ''' </summary>
     Private Sub _ChangeTreeview()
+        ComboBox1.Tag = True
+        Common.ContrConfigName = Common.ContrMonitorName
+        Define.InitValue(0) = Common.ContrConfigName
+        Label2.Text = Common.ContrConfigName
+        ComboBox1.Tag = False
+        LoadTree()
+    End Sub
+
+    ''' <summary>
+    ''' A node opens its page. The calibration of the HAT600P family is this program's own page.
+    ''' </summary>
+    Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
+        If e.Node.Name = "数据校准" And Common.ContrConfigName.StartsWith("HAT600P") Then
+            If Common.fr IsNot Nothing Then Common.fr.Close()
+            Common.TopLable.Text = e.Node.Text
+            Common.fr = New frmAdjust With {.Text = e.Node.Text, .AutoScroll = True, .MdiParent = Me, .ControlBox = False, .WindowState = FormWindowState.Maximized}
+            Common.fr.Show()
+        Else
+            Define.CurrentContr.TreeViewEvents(e)
+        End If
+    End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        If ComboBox1.Tag = True Then Exit Sub
+        NewContr([Enum].Parse(GetType(Enum_ContrName), ComboBox1.Text), ComboBox1.Text, True)
+        LoadTree()
+    End Sub
+
+    ''' <summary>
+    ''' A new configuration of the chosen model, with the defaults.
+    ''' </summary>
+    Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click, NewToolStripButton.ButtonClick
+        IndataConfig_Init()
+        Define.IndataConfig = Define.InitConfig.Clone()
+        Define.Config_string = New Define._Config_string
+        ToolStripTextBox4.Text = ""
+        ToolStripTextBox4.Visible = False
+        ToolStripLabel4.Visible = False
+        NewContr([Enum].Parse(GetType(Enum_ContrName), Common.ContrConfigName), Common.ContrConfigName, True)
         LoadTree()
     End Sub
 

@@ -19,7 +19,8 @@ Public Module Mod_NewContr
     ''' monitored name changes.
     ''' </summary>
     Public Sub NewContr(ByVal id As Enum_ContrName, ByVal name As String, ByVal ifSetContrName As Boolean)
-        Dim contr As Type = Reflection.Assembly.LoadFrom(IO.Path.Combine(Application.StartupPath, "HAT660.dll")).GetType("HAT660.HAT660")
+        Dim beside As String = IO.Path.GetDirectoryName(GetType(Mod_NewContr).Assembly.Location)
+        Dim contr As Type = Reflection.Assembly.LoadFrom(IO.Path.Combine(beside, "HAT660.dll")).GetType("HAT660.HAT660")
         Define.CurrentContr = Activator.CreateInstance(contr, name, ifSetContrName)
         If ifSetContrName Then Define.InitValue(0) = name
     End Sub

@@ -27,6 +27,8 @@ Public Module Parameter
     Public Partial_C() As String = {"无校验", "奇校验", "偶校验"}
     Public Partial_TW() As String = {"無校驗", "奇校驗", "偶校驗"}
     Public Partial_E() As String = {"None", "Odd", "Even"}
+    ''' <summary>The HAT600P family, for the calibration page's model.</summary>
+    Public ContrName() As String = {"HAT600PBI", "HAT600PI", "HAT600PB", "HAT600P", "HAT600PS"}
     Public Bit_C() As String = {"1200bps", "2400bps", "4800bps", "9600bps", "19200bps", "38400bps", "57600bps", "115200bps"}
 
     Public ATSType_C() As String = {"PC级开关", "CB级开关"}

@@ -22,6 +22,11 @@ Public Class HAT660
         ParaSet_660.Output_C = ParaSet_660.Output_Sync_C
         ParaSet_660.Output_TW = ParaSet_660.Output_Sync_TW
         ParaSet_660.Output_E = ParaSet_660.Output_Sync_E
+        ' The cycle's events go to the host's tree and to the data-analysis page, once.
+        RemoveHandler WorkMain_660.Ev_ChangeTreeview, Common.ChangeTreeview
+        AddHandler WorkMain_660.Ev_ChangeTreeview, Common.ChangeTreeview
+        RemoveHandler WorkMain_660.ReadMoreOverEvent_Small, AddressOf Frm_DataAnalysis.ReadMoreOverEvent_Small
+        AddHandler WorkMain_660.ReadMoreOverEvent_Small, AddressOf Frm_DataAnalysis.ReadMoreOverEvent_Small
     End Sub
 
     '&&&&&&&&&&&&&&&&&&&&&&&&&& TreeView 文件&&&&&&&&&&&&&&&&&&&
@@ -262,7 +267,9 @@ Public Class HAT660
         fr.Text = e.Node.Text
         fr.AutoScroll = True
         fr.AutoSize = True
-        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
+        ' GrowOnly: under Mono a maximized MDI child that also shrinks to its content lays itself
+        ' out again without end.
+        fr.AutoSizeMode = AutoSizeMode.GrowOnly
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized

@@ -109,7 +109,7 @@ Partial Public Class frmAdjust
     ''' Runs the steps in a fixed order: stored reference values and the interface language load
     ''' before the device is asked for its settings.
     ''' </summary>
-    Private Sub frmAdjust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmAdjust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadXSValue()
         Linguister()
         ' A WorkNum of 5 is kept; any other value becomes 4.
