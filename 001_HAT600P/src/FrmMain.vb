@@ -317,6 +317,26 @@ Partial Public Class FrmMain
 
     End Sub
 
+    ''' <summary>
+    ''' Opens a .hgm configuration through the current controller; the open page takes its values.
+    ''' A refused file leaves the path box empty and hidden.
+    ''' </summary>
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click
+        Dim dlg As New OpenFileDialog()
+        dlg.Filter = "Config Files (*.hgm)|*.hgm"
+        If dlg.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+        If LCase(IO.Path.GetExtension(dlg.FileName)) = ".hgm" AndAlso Define.CurrentContr.LoadFile(dlg.FileName) Then
+            ToolStripTextBox4.Text = dlg.FileName
+            ToolStripLabel4.Visible = True
+            ToolStripTextBox4.Visible = True
+        Else
+            ToolStripTextBox4.Text = ""
+            ToolStripLabel4.Visible = False
+            ToolStripTextBox4.Visible = False
+            MsgBox(Common.Info(Parameter.info_Text.文件打开失败), MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Common.Info(Parameter.info_Text.警告))
+        End If
+    End Sub
+
     Private Sub SaveToolStripMenuItem_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
         SaveToolStripButton_Click(Sender, e)
     End Sub
@@ -602,14 +622,17 @@ Partial Public Class FrmMain
     ''' A new configuration of the chosen model, with the defaults.
     ''' </summary>
     Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click, NewToolStripButton.ButtonClick
-        IndataConfig_Init()
-        Define.IndataConfig = Define.InitConfig.Clone()
-        Define.Config_string = New Define._Config_string
         ToolStripTextBox4.Text = ""
         ToolStripTextBox4.Visible = False
         ToolStripLabel4.Visible = False
+        ' The tree first: the page it closes still writes into the old configuration.
         NewContr([Enum].Parse(GetType(Enum_ContrName), Common.ContrConfigName), Common.ContrConfigName, True)
         LoadTree()
+        IndataConfig_Init()
+        Define.IndataConfig = Define.InitConfig.Clone()
+        Define.Config_string = New Define._Config_string
+        Common.ReadValueFlag = True
+        Common.FromRefresh()
     End Sub
 
     Private CycleBusy As Boolean

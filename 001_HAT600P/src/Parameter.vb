@@ -18,10 +18,11 @@ Public Module Parameter
         文件保存失败
         误差太大_不能写入
         输入控制器描述
+        文件打开失败
     End Enum
-    Public info_Text_C() As String = {"未连接", "已连接", "严重故障", "一般告警", "通讯已连接，是否读取配置？", "请选择正确的控制器型号", "提示", "确认将配置写入模块？非专业人员请勿操作！", "警告", "文件保存成功", "保存", "文件保存失败", "误差太大，不能写入！", "输入控制器描述"}
-    Public info_Text_TW() As String = {"未連接", "已連接", "嚴重故障", "一般告警", "通訊已連接，是否讀取配置？", "請選擇正確的控制器型號", "提示", "確認將配置寫入模塊？非專業人員請勿操作！", "警告", "文件保存成功", "保存", "文件保存失敗", "誤差太大，不能寫入！", "輸入控制器描述"}
-    Public info_Text_E() As String = {"Disconnected", "Connected", "Shutdown Alarm", "Warning Alarm", "Connected. Read the configuration?", "Please select the correct controller model", "Information", "Write the configuration to the module? Non-professionals must not operate!", "Warning", "File saved", "Save", "File save failed", "Error too large, cannot write!", "Input controller description"}
+    Public info_Text_C() As String = {"未连接", "已连接", "严重故障", "一般告警", "通讯已连接，是否读取配置？", "请选择正确的控制器型号", "提示", "确认将配置写入模块？非专业人员请勿操作！", "警告", "文件保存成功", "保存", "文件保存失败", "误差太大，不能写入！", "输入控制器描述", "文件打开失败"}
+    Public info_Text_TW() As String = {"未連接", "已連接", "嚴重故障", "一般告警", "通訊已連接，是否讀取配置？", "請選擇正確的控制器型號", "提示", "確認將配置寫入模塊？非專業人員請勿操作！", "警告", "文件保存成功", "保存", "文件保存失敗", "誤差太大，不能寫入！", "輸入控制器描述", "文件打開失敗"}
+    Public info_Text_E() As String = {"Disconnected", "Connected", "Shutdown Alarm", "Warning Alarm", "Connected. Read the configuration?", "Please select the correct controller model", "Information", "Write the configuration to the module? Non-professionals must not operate!", "Warning", "File saved", "Save", "File save failed", "Error too large, cannot write!", "Input controller description", "File open failed"}
 
     ''' <summary>Parity in the order of IO.Ports.Parity: None, Odd, Even.</summary>
     Public Partial_C() As String = {"无校验", "奇校验", "偶校验"}
