@@ -5,8 +5,9 @@ cd "$(dirname "$0")"
 dotnet build HAT600P.sln -nologo -v q
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: *//')
 runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+gcc -shared -fPIC -O2 -o bin/Debug/modemshim.so stubs/modemshim.c -ldl
 set +e
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" bin/Debug/HAT600P.Tests.dll -noshadow | tee /tmp/hat600p-tests.log
+MONO_IOMAP=all LD_PRELOAD="$PWD/bin/Debug/modemshim.so" xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" bin/Debug/HAT600P.Tests.dll -noshadow | tee /tmp/hat600p-tests.log
 code=${PIPESTATUS[0]}
 set -e
 total=$(grep -o 'Total: [0-9]*' /tmp/hat600p-tests.log | awk '{s+=$2} END {print s+0}')

@@ -559,6 +559,7 @@ Partial Public Class FrmMain
         Label2.Text = Common.ContrConfigName
         ComboBox1.Tag = False
         ChangeLanguage()
+        RefreshToolStripButton.PerformClick()
         TmrAlarm.Start()
     End Sub
 
@@ -633,6 +634,40 @@ Partial Public Class FrmMain
         Define.Config_string = New Define._Config_string
         Common.ReadValueFlag = True
         Common.FromRefresh()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the serial ports in the port menu and the port box, and picks the chosen one again.
+    ''' </summary>
+    Private Sub RefreshToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshToolStripButton.Click
+        Dim chosen As String = Define.InitValue(2)
+        PortToolStripMenuItem.DropDownItems.Clear()
+        PortToolStripComboBox.Items.Clear()
+        For Each port As String In IO.Ports.SerialPort.GetPortNames()
+            PortToolStripMenuItem.DropDownItems.Add(New ToolStripMenuItem(port))
+            PortToolStripComboBox.Items.Add(port)
+        Next
+        PortToolStripComboBox.SelectedItem = chosen
+    End Sub
+
+    ''' <summary>The link starts again on the chosen port.</summary>
+    Private Sub PortToolStripComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PortToolStripComboBox.SelectedIndexChanged
+        Define.InitValue(2) = PortToolStripComboBox.Text
+        Common.Com_Err = True
+    End Sub
+
+    Private Sub ToolStripComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripComboBox1.SelectedIndexChanged
+        Common._BaudRate = Val(ToolStripComboBox1.Text)
+    End Sub
+
+    Private Sub ToolStripComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripComboBox2.SelectedIndexChanged
+        Common._Parity = ToolStripComboBox2.SelectedIndex
+    End Sub
+
+    ''' <summary>The station address the link talks to (1 to 254).</summary>
+    Private Sub ModAddrToolStripComboBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModAddrToolStripComboBox.SelectedIndexChanged, ModAddrToolStripComboBox.TextChanged
+        Dim address As Integer = Val(ModAddrToolStripComboBox.Text)
+        If address >= 1 And address <= 254 Then Common.ModAddr = address
     End Sub
 
     Private CycleBusy As Boolean

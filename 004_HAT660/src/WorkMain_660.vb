@@ -50,10 +50,11 @@ Module WorkMain_660
                         If OperatePower = 1 Or OperatePower = 3 Or OperatePower = 4 Or OperatePower = 5 Then
                             TestConnect = True
                             ' The new address is written to register 3401 at station 0. On success
-                            ' the cycle restarts, but the monitor read below still runs in this
-                            ' call.
+                            ' the link follows it and the cycle restarts, but the monitor read below
+                            ' still runs in this call.
                             If ReadWriteData(0, 6, 3401, WriteModaddr) Then
                                 WorkNum = 0
+                                ModAddr = WriteModaddr
                                 WriteModaddr = 0
                                 TestConnect = False
                             End If

@@ -36,6 +36,31 @@ Public Module Program
     End Function
 
     ''' <summary>
+    ''' Lets the program run (its timers and the cycle) until the condition holds or the time is up.
+    ''' </summary>
+    Public Function Pump(ByVal condition As Func(Of Boolean), ByVal seconds As Double) As Boolean
+        Dim clock As Stopwatch = Stopwatch.StartNew()
+        Do Until condition() Or clock.Elapsed.TotalSeconds > seconds
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return condition()
+    End Function
+
+    ''' <summary>
+    ''' The main window on the stand-in's port, connected.
+    ''' </summary>
+    Public Function Connect(ByVal main As FrmMain) As List(Of String)
+        Dim shown As List(Of String) = Nothing
+        main.RefreshToolStripButton.PerformClick()
+        shown = Dialogs(Sub()
+                            main.PortToolStripComboBox.SelectedItem = Device.Link
+                            Pump(Function() Not Common.Com_Err And Common.FirstConnect, 10)
+                        End Sub, DialogResult.Cancel)
+        Return shown
+    End Function
+
+    ''' <summary>
     ''' A click on a control that has no PerformClick.
     ''' </summary>
     Public Sub ClickOn(ByVal target As Control)
