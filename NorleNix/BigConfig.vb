@@ -60,6 +60,7 @@ Public Class BigConfig
     ''' progress to progress + stepValue. Cancel stops it.
     ''' </summary>
     Public Function WriteConfig(ByVal progress As Integer, ByVal stepValue As Integer) As Boolean
+        Common.ExitButtonShow(True)
         For i As Integer = 0 To ConfigList.Count - 1
             If CancelFlag = 0 Then Return False
             Dim Config As Config = ConfigList(i)

@@ -71,7 +71,11 @@ Public Class Common
     Public Shared WorkNum As Integer
     Public Shared ReadValueFlag As Boolean
     Public Shared FirstConnect As Boolean
-    Public Shared OperatePower As Integer
+    ''' <summary>
+    ''' The rights of the user: 1, 4, 5 all; 2 configuration; 3 address and calibration; 0 none. A
+    ''' password (inPw) narrows it; without one the program may do everything.
+    ''' </summary>
+    Public Shared OperatePower As Integer = 1
     Public Shared 公共故障报警 As Boolean
     Public Shared 公共警告报警 As Boolean
     Public Shared JZCSFlag As Boolean
@@ -290,10 +294,14 @@ Public Class Common
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Shows the Cancel button for a long transfer; showing it clears an old cancel.</summary>
+    ''' <summary>
+    ''' Shows the Cancel button for a long transfer, or hides it. Showing it clears an old cancel;
+    ''' while it stays shown a press (CancelFlag 0) holds.
+    ''' </summary>
     Public Shared Sub ExitButtonShow(ByVal visible As Boolean)
+        If ExitButton Is Nothing OrElse ExitButton.Visible = visible Then Exit Sub
         If visible Then CancelFlag = 1
-        If ExitButton IsNot Nothing AndAlso ExitButton.Visible <> visible Then ExitButton.Visible = visible
+        ExitButton.Visible = visible
     End Sub
 
     Public Shared Sub MsgboxShow(ByVal text As String)
@@ -306,12 +314,14 @@ Public Class Common
 
     ''' <summary>
     ''' The open page takes the store again (ReadValueFlag True) or pushes into it (False): toggling
-    ''' Enabled raises its EnabledChanged.
+    ''' Enabled raises its EnabledChanged. The flag then goes back to pushing: under Mono a modal
+    ''' dialog disables the main window and so raises EnabledChanged too, which must not undo edits.
     ''' </summary>
     Public Shared Sub FromRefresh()
         If fr Is Nothing Then Exit Sub
         fr.Enabled = False
         fr.Enabled = True
+        ReadValueFlag = False
     End Sub
 
     ''' <summary>
@@ -338,32 +348,35 @@ Public Class Common
     Private Shared Connected As Boolean
 
     ''' <summary>
-    ''' The link's part of every cycle. Without a connection it tries once a second: it opens COM on
-    ''' the chosen port (Define.InitValue(2)) with the chosen baud rate and parity and reads the
-    ''' device's module information. A good read is a new connection: it gives the model name,
-    ''' version and date and clears FirstConnect. A failed try closes COM again, so the model's steps
-    ''' fail at once instead of waiting for replies.
+    ''' The link's part of the cycle, once a second: without a connection it opens COM on the chosen
+    ''' port (Define.InitValue(2)) with the chosen baud rate and parity; then it reads the device's
+    ''' module information, so the model name, version and date stay the device's own. The first good
+    ''' read is a new connection and clears FirstConnect. A failed read closes COM, so the model's
+    ''' steps fail at once instead of waiting for replies.
     ''' </summary>
     Public Overridable Sub Main_Cycle()
-        If Com_Err Then Connected = False
-        If Connected Or (Now - ComTimerLastTime).TotalMilliseconds < 1000 Then Exit Sub
+        If (Now - ComTimerLastTime).TotalMilliseconds < 1000 Then Exit Sub
         ComTimerLastTime = Now
         Try
-            If COM.IsOpen Then COM.Close()
-            Com_Err = True
-            If Not SerialPort.GetPortNames().Contains(InitValue(2)) Then Exit Sub
-            COM.PortName = InitValue(2)
-            COM.BaudRate = _BaudRate
-            COM.Parity = _Parity
-            COM.Open()
-            Connected = ReadWriteData(ModAddr, 3, Addr_ModuleInfo, 16)
+            If Com_Err Or Not COM.IsOpen Then
+                Connected = False
+                If COM.IsOpen Then COM.Close()
+                Com_Err = True
+                If Not SerialPort.GetPortNames().Contains(InitValue(2)) Then Exit Sub
+                COM.PortName = InitValue(2)
+                COM.BaudRate = _BaudRate
+                COM.Parity = _Parity
+                COM.Open()
+            End If
+            If Not ReadWriteData(ModAddr, 3, Addr_ModuleInfo, 16) Then
+                Connected = False
+                COM.Close()
+                Exit Sub
+            End If
         Catch ex As Exception
             debugPrint(ex.Message, False)
-        End Try
-        If Not Connected Then
-            COM.Close()
             Exit Sub
-        End If
+        End Try
         InData.CopyTo(ModuleData, 0)
         Dim name As String = ""
         For i As Integer = 0 To 7
@@ -372,7 +385,8 @@ Public Class Common
         ContrMonitorName = name.Trim(Chr(0), " "c)
         ContrMonitorHardVersion = "V" & Format(ModuleData(10) / 10, "0.0")
         ContrMonitorHardVersionDate = Format(ModuleData(12), "00") & "-" & Format(ModuleData(13), "00") & "-" & Format(ModuleData(14), "00")
-        FirstConnect = False
+        If Not Connected Then FirstConnect = False
+        Connected = True
     End Sub
 
     Public Overridable Function ConvertConfigFile(ByVal Filename As String, ByVal tempStr As String) As Boolean

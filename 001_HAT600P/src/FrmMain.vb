@@ -326,6 +326,7 @@ Partial Public Class FrmMain
         dlg.Filter = "Config Files (*.hgm)|*.hgm"
         If dlg.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
         If LCase(IO.Path.GetExtension(dlg.FileName)) = ".hgm" AndAlso Define.CurrentContr.LoadFile(dlg.FileName) Then
+            Common.ReadValueFlag = False
             ToolStripTextBox4.Text = dlg.FileName
             ToolStripLabel4.Visible = True
             ToolStripTextBox4.Visible = True

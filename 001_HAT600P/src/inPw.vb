@@ -5,7 +5,7 @@
 Public Class inPw
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly TxtPassword As New TextBox With {.Location = New Point(20, 20), .Size = New Size(200, 21), .PasswordChar = "*"c}
+    Friend ReadOnly TxtPassword As New TextBox With {.Location = New Point(20, 20), .Size = New Size(200, 21), .PasswordChar = "*"c}
 
     Public Sub New()
         Me.FormBorderStyle = FormBorderStyle.FixedDialog

@@ -47,6 +47,7 @@ Public Class Device
     ''' <summary>Sets measured values as the tester does, in the values file.</summary>
     Public Sub Measure(ByVal register As Integer, ByVal newValue As Integer)
         File.AppendAllText(ValuesFile, $"{register} = {newValue}" & vbLf)
+        Pump(Function() Value("r" & register) = newValue, 5)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

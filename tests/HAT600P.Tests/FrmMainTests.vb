@@ -28,7 +28,7 @@ Public Class FrmMainTests
         Settings().Reload()
 
         Common.Language = Common._Language.Chinese_s
-        main = OpenMain()
+        main = OpenMain(False)
         Assert.Equal(Common._Language.English, Common.Language)
         Assert.Equal("&File", main.FileMenu.Text)
         main.简体中文CHSToolStripMenuItem.PerformClick()

@@ -7,6 +7,9 @@ Imports Microsoft.VisualBasic.ApplicationServices
 ''' What the program's start does before the main window: the settings (005) need My.Application.
 ''' </summary>
 Public Module Program
+    ''' <summary>What the dialogs of the running Dialogs call showed so far.</summary>
+    Public Shown As New List(Of String)
+
     Public Sub StartProgram()
         Dim holder As Type = Assembly.Load("HAT600PMy").GetType("HAT600P.MyProject")
         Dim field As FieldInfo = holder.GetField("Application", BindingFlags.Static Or BindingFlags.NonPublic)
@@ -14,10 +17,17 @@ Public Module Program
     End Sub
 
     ''' <summary>
-    ''' The program as a user starts it: its main window open.
+    ''' The program as a user starts it: its main window open, fresh from the default link settings
+    ''' and language unless it is a restart.
     ''' </summary>
-    Public Function OpenMain() As FrmMain
+    Public Function OpenMain(Optional ByVal fresh As Boolean = True) As FrmMain
         StartProgram()
+        If fresh Then
+            For Each setting As String() In {New String() {"Language", "0"}, New String() {"ModAddr", "1"}, New String() {"BaudRate", "9600"},
+                                             New String() {"Parity", "0"}, New String() {"ComPort", "USB"}}
+                Settings()(setting(0)) = Convert.ChangeType(setting(1), Settings()(setting(0)).GetType())
+            Next
+        End If
         Dim main As New FrmMain
         main.Show()
         Application.DoEvents()
@@ -76,17 +86,20 @@ Public Module Program
 
     ''' <summary>
     ''' Runs the action and answers every modal dialog it opens (message boxes too) with the given
-    ''' result. Returns what each showed: a message box's text, or a form's type name and title.
+    ''' result, or lets handle answer a form it takes (it returns True). Returns what each showed: a
+    ''' message box's text, or a form's type name and title.
     ''' </summary>
-    Public Function Dialogs(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK) As List(Of String)
+    Public Function Dialogs(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK,
+                            Optional ByVal handle As Func(Of Form, Boolean) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
+        Shown = seen
         Dim tmr As New Timer With {.Interval = 100}
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms
                                      If f.Modal And Not f.Disposing Then
                                          Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                                          seen.Add(If(text Is Nothing, f.GetType().Name & ":" & f.Text, CStr(text.GetValue(f))))
-                                         f.DialogResult = answer
+                                         If handle Is Nothing OrElse Not handle(f) Then f.DialogResult = answer
                                          Exit For
                                      End If
                                  Next

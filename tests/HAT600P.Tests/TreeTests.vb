@@ -98,7 +98,7 @@ Public Class TreeTests
     Public Sub TheModelChosenIsTheOneOfTheNextStart()
         Main.ComboBox1.Text = "HAT660BI"
         Main.Close()
-        Dim again As FrmMain = OpenMain()
+        Dim again As FrmMain = OpenMain(False)
         Assert.Equal("HAT660BI", again.ComboBox1.Text)
         Assert.Equal("HAT660BI", Common.ContrConfigName)
         again.ComboBox1.Text = "HAT660S"
