@@ -3,7 +3,7 @@
 
 A Modbus RTU slave on a pseudo-terminal linked as a serial device the program lists
 (default /dev/ttyUSB9). It answers functions 3, 5, 6 and 16 with CRC and exception replies,
-keeps what is written, and reports the model name it is started with. It answers only at its
+keeps what is written, reports the model name it is started with, and starts with calibration factors of 1000. It answers only at its
 address and only while the port is set to its baud rate and parity; a write of register 3401
 moves it to a new address. Measured values come from a text file the tester edits, one
 "register = value" a line, read again whenever it changes. After every write it dumps its
@@ -20,6 +20,7 @@ import time
 MODULE_INFO = 1600
 MODULE_ADDRESS = 3401
 CHARACTERS = 20000
+CALIBRATION = 9000
 BUILT_IN = "控制器发电机市电"
 
 
@@ -51,6 +52,8 @@ class Device:
                                CHARACTERS: len(BUILT_IN), CHARACTERS + 1: len(BUILT_IN)})
         for i, c in enumerate(BUILT_IN):
             self.registers[CHARACTERS + 4 + i] = ord(c)
+        for i in range(1, 18):
+            self.registers[CALIBRATION + i] = 1000
         self.values_time = None
 
     def read_values(self):
