@@ -5,7 +5,7 @@ A Modbus RTU slave on a pseudo-terminal linked as a serial device the program li
 (default /dev/ttyUSB9). It answers functions 3, 5, 6 and 16 with CRC and exception replies,
 keeps what is written, reports the model name it is started with, and starts with calibration factors of 1000. It answers only at its
 address and only while the port is set to its baud rate and parity; a write of register 3401
-moves it to a new address. Measured values come from a text file the tester edits, one
+moves it to a new address; with --refuse it lacks one register. Measured values come from a text file the tester edits, one
 "register = value" a line, read again whenever it changes. After every write it dumps its
 registers and coils ("r<register>=<value>", "c<coil>=<value>", "address=<n>") to a file.
 
@@ -84,6 +84,9 @@ class Device:
         station, function = frame[0], frame[1]
         register = frame[2] * 256 + frame[3]
         value = frame[4] * 256 + frame[5]
+        count = frame[4] * 256 + frame[5] if function in (3, 16) else 1
+        if self.args.refuse is not None and register <= self.args.refuse < register + count:
+            return [station, function | 0x80, 2]
         if function == 3:
             if not 1 <= value <= 125 or register + value > 0x10000:
                 return [station, 0x83, 2]
@@ -165,6 +168,7 @@ def main():
     parser.add_argument("--parity", choices="NEO", default="N")
     parser.add_argument("--values", help="measured values, 'register = value' a line")
     parser.add_argument("--dump", help="where to write the registers after each write")
+    parser.add_argument("--refuse", type=int, help="a register the device lacks: requests touching it get exception 2")
     Device(parser.parse_args()).serve()
 
 

@@ -671,6 +671,24 @@ Partial Public Class FrmMain
         If address >= 1 And address <= 254 Then Common.ModAddr = address
     End Sub
 
+    ''' <summary>
+    ''' Asks the cycle to write the language pack: the output functions in English and in the current
+    ''' language. Characters the device's table lacks join it, and the table is written first.
+    ''' </summary>
+    Private Sub 写入语言包ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 写入语言包ToolStripMenuItem.Click
+        If Mod_RWWord.ZK.StrWord = "" Then
+            ComCmd.ReadUcode = True
+            Exit Sub
+        End If
+        Mod_RWWord.LangString = Parameter.Output_E.Concat(Choose(Common.Language + 1, Parameter.Output_C, Parameter.Output_TW, New String() {})).ToArray()
+        Mod_RWWord.ZK.WriteNewChinese = False
+        For Each text As String In Mod_RWWord.LangString
+            Mod_RWWord.EncodeString(text, 32)
+        Next
+        ComCmd.WriteClearFlash = Mod_RWWord.ZK.WriteNewChinese
+        ComCmd.WriteLangString = True
+    End Sub
+
     Private CycleBusy As Boolean
 
     ''' <summary>
