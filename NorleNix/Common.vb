@@ -283,6 +283,28 @@ Public Class Common
     End Function
 
     ''' <summary>
+    ''' The rights a password gives, from the passwords in the settings (Define.InitValue 3 to 5):
+    ''' 工程师 1, 技术员1 2, 技术员2 3; an empty or wrong one 0.
+    ''' </summary>
+    Public Shared Function PasswordPower(ByVal password As String) As Integer
+        If password = "" Then Return 0
+        Select Case password
+            Case InitValue(5)
+                Return 1
+            Case InitValue(3)
+                Return 2
+            Case InitValue(4)
+                Return 3
+        End Select
+        Return 0
+    End Function
+
+    ''' <summary>Asks for the calibration password and sets OperatePower from it.</summary>
+    Public Shared Sub ShowPassWordInPutAdjust()
+        OperatePower = PasswordPower(InputBox(Choose(Language + 1, "输入密码", "輸入密碼", "Password")))
+    End Sub
+
+    ''' <summary>
     ''' -1 hides the status bar's progress bar; 0 to 100 shows it at that value, and lets the window
     ''' paint and take a click on Cancel.
     ''' </summary>

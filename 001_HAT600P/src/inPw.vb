@@ -1,6 +1,5 @@
 ''' <summary>
-''' Asks for a password before a write and sets OperatePower from the passwords in the settings:
-''' 工程师 1, 技术员1 2, 技术员2 3; a wrong one gives 0.
+''' Asks for a password before a write and sets OperatePower from it (Common.PasswordPower).
 ''' </summary>
 Public Class inPw
     Inherits System.Windows.Forms.Form
@@ -27,18 +26,7 @@ Public Class inPw
     End Sub
 
     Private Sub OK_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Select Case TxtPassword.Text
-            Case ""
-                Common.OperatePower = 0
-            Case Define.InitValue(5)
-                Common.OperatePower = 1
-            Case Define.InitValue(3)
-                Common.OperatePower = 2
-            Case Define.InitValue(4)
-                Common.OperatePower = 3
-            Case Else
-                Common.OperatePower = 0
-        End Select
+        Common.OperatePower = Common.PasswordPower(TxtPassword.Text)
         Me.DialogResult = DialogResult.OK
     End Sub
 End Class

@@ -74,6 +74,8 @@ Public Class LogTests
 
     <Fact>
     Public Sub TheLanguagePackLeavesItsStringsAndCharactersInTheDevice()
+        Mod_RWWord.ZK = New Mod_RWWord._ZK
+        Common.ComCmd.ReadUcode = True
         Assert.True(Pump(Function() Mod_RWWord.ZK.StrWord <> "", 10))
         Main.写入语言包ToolStripMenuItem.PerformClick()
         Assert.True(Pump(Function() Not Common.ComCmd.WriteLangString, 20))
