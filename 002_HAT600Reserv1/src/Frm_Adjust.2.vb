@@ -174,7 +174,7 @@ Partial Public Class frm_Adjust
     End Sub
 
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
 
         ShowPassWordInPutAdjust()
 
@@ -567,5 +567,118 @@ Partial Public Class frm_Adjust
         JZDataBuf(0) = 0
         ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 18)
 
+    End Sub
+
+    ''' <summary>
+    ''' After the password, one channel's factor, reference × scale × factor ÷ reading, to
+    ''' Addr_Adjust_9000 + jz, as Button1 does; a factor outside 700–1300 is refused with the message.
+    ''' </summary>
+    Private Sub SetChannel(ByVal nud As NumericUpDown, ByVal scale As Integer, ByVal jz As Integer, ByVal reading As UInt16)
+        ShowPassWordInPutAdjust()
+        If ComCmd.WriteJZData <> 0 Then Return
+        If reading = 0 Or JZCSFlag = False Then Return
+        Dim factor As Double = nud.Value * scale * JZCSData(jz) / reading
+        If factor >= 700 And factor <= 1300 Then
+            ReDim JZDataBuf(0)
+            JZDataBuf(0) = factor
+            ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + jz)
+            Me.Err.SetError(nud, "")
+        Else
+            MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' After the password, "Set All": the factors of consecutive channels from Addr_Adjust_9000 + first
+    ''' on, each {box, reading index} or Nothing; a channel that is Nothing, unread or refused keeps
+    ''' its factor (65535) and a refused one is marked, as Button17 does.
+    ''' </summary>
+    Private Sub SetChannels(ByVal first As Integer, ByVal ParamArray channels()() As Object)
+        ShowPassWordInPutAdjust()
+        If ComCmd.WriteJZData <> 0 Then Return
+        If JZCSFlag = False Then Return
+        ReDim JZDataBuf(channels.Length - 1)
+        For i As Integer = 0 To channels.Length - 1
+            JZDataBuf(i) = 65535
+            If channels(i) Is Nothing OrElse RealTimeData(channels(i)(1)) = 0 Then Continue For
+            Dim nud As NumericUpDown = channels(i)(0)
+            Dim factor As Double = nud.Value * JZCSData(first + i) / RealTimeData(channels(i)(1))
+            If factor >= 700 And factor <= 1300 Then
+                JZDataBuf(i) = factor
+                Me.Err.SetError(nud, "")
+            Else
+                Me.Err.SetError(nud, Info(info_Text.误差太大_不能写入))
+                Me.Err.SetIconAlignment(nud, Windows.Forms.ErrorIconAlignment.MiddleLeft)
+            End If
+        Next
+        ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + first)
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        SetChannel(NumericUpDown2, 1, 8, RealTimeData(4))
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        SetChannel(NumericUpDown3, 1, 9, RealTimeData(5))
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        SetChannel(NumericUpDown4, 1, 1, RealTimeData(0))
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        SetChannel(NumericUpDown5, 1, 2, RealTimeData(1))
+    End Sub
+
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        SetChannel(NumericUpDown6, 1, 3, RealTimeData(2))
+    End Sub
+
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
+        SetChannel(NumericUpDown7, 1, 10, RealTimeData(23))
+    End Sub
+
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+        SetChannel(NumericUpDown12, 1, 11, RealTimeData(24))
+    End Sub
+
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        SetChannel(NumericUpDown11, 1, 12, RealTimeData(25))
+    End Sub
+
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+        SetChannel(NumericUpDown10, 1, 4, RealTimeData(20))
+    End Sub
+
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+        SetChannel(NumericUpDown9, 1, 5, RealTimeData(21))
+    End Sub
+
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        SetChannel(NumericUpDown8, 1, 6, RealTimeData(22))
+    End Sub
+
+    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
+        SetChannel(NumericUpDown16, 10, 16, RealTimeData(43))
+    End Sub
+
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        SetChannels(1, New Object() {NumericUpDown4, 0}, New Object() {NumericUpDown5, 1}, New Object() {NumericUpDown6, 2}, Nothing, Nothing, Nothing,
+                    New Object() {NumericUpDown1, 3}, New Object() {NumericUpDown2, 4}, New Object() {NumericUpDown3, 5})
+    End Sub
+
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        SetChannels(4, New Object() {NumericUpDown10, 20}, New Object() {NumericUpDown9, 21}, New Object() {NumericUpDown8, 22}, Nothing, Nothing, Nothing,
+                    New Object() {NumericUpDown7, 23}, New Object() {NumericUpDown12, 24}, New Object() {NumericUpDown11, 25})
+    End Sub
+
+    ''' <summary>The S1 defaults, as Button9 writes S2's, from Addr_Adjust_9000 + 1 on.</summary>
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        ShowPassWordInPutAdjust()
+        If ComCmd.WriteJZData <> 0 Then Return
+        If JZCSFlag = False Then Return
+        JZDataBuf = New UInt16() {1000, 1000, 1000, 65535, 65535, 65535, 1000, 1000, 1000}
+        ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 1)
+        Me.Err.Clear()
     End Sub
 End Class

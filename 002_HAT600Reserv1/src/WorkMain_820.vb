@@ -1,7 +1,7 @@
 Imports NorleNix
 Imports NorleNix.Common
 
-Module WorkMain_820
+Public Module WorkMain_820
 
     Public interval As UInt16 = 20  '20个 大循环 读取一次配置。
     Public Event ReadMoreOverEvent_Small()

@@ -90,7 +90,7 @@ Partial Public Class frm_Adjust
     Private Shared Version_No As Double = 1
 
 
-    Private Sub frmAdjust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmAdjust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         ' Values loaded here are saved again by SaveXSValue on closing.
@@ -111,7 +111,7 @@ Partial Public Class frm_Adjust
     End Sub
 
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Any link or data error, or a monitored controller that differs from the configured one,
         ' blanks the readings and disables every calibration button. The early return then keeps
         ' stale RealTimeData from being displayed.
@@ -244,7 +244,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Common_820.ShowPassWordInPutAdjust()
 
         ' While an earlier write is still pending, the click does nothing. This keeps a second
@@ -276,7 +276,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub frmAdjust_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmAdjust_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Reading of JZ data stops when the form closes. It is restarted by the next Load.
         Common.ComCmd.ReadJZData = False
