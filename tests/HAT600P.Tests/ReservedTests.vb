@@ -118,6 +118,7 @@ Public Class ReservedTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Cycle.Dispose()
+        Define.COM.Close()
         Stub.Dispose()
     End Sub
 End Class
