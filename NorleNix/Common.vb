@@ -334,15 +334,29 @@ Public Class Common
         If lbl IsNot Nothing Then lbl.Text = text
     End Sub
 
+    ''' <summary>True only while the program toggles the open page's Enabled to sync it.</summary>
+    Public Shared frToggling As Boolean
+
+    ''' <summary>
+    ''' Whether a page's EnabledChanged is the program's own toggle (FromRefresh, SaveFile, LoadFile),
+    ''' which syncs the page once. Under Mono every modal dialog, a page's own message box too,
+    ''' disables the main window and so raises EnabledChanged: that syncs nothing.
+    ''' </summary>
+    Public Shared Function frToggled() As Boolean
+        frToggled = frToggling
+        frToggling = False
+    End Function
+
     ''' <summary>
     ''' The open page takes the store again (ReadValueFlag True) or pushes into it (False): toggling
-    ''' Enabled raises its EnabledChanged. The flag then goes back to pushing: under Mono a modal
-    ''' dialog disables the main window and so raises EnabledChanged too, which must not undo edits.
+    ''' Enabled raises its EnabledChanged. The flag then goes back to pushing.
     ''' </summary>
     Public Shared Sub FromRefresh()
         If fr Is Nothing Then Exit Sub
+        frToggling = True
         fr.Enabled = False
         fr.Enabled = True
+        frToggling = False
         ReadValueFlag = False
     End Sub
 

@@ -3,7 +3,8 @@
 
 A Modbus RTU slave on a pseudo-terminal linked as a serial device the program lists
 (default /dev/ttyUSB9). It answers functions 3, 5, 6 and 16 with CRC and exception replies,
-keeps what is written, reports the model name it is started with, and starts with calibration factors of 1000. It answers only at its
+keeps what is written, reports the model name it is started with, and starts with calibration factors of 1000
+and a configuration every page can show (register 2825 = 3). It answers only at its
 address and only while the port is set to its baud rate and parity; a write of register 3401
 moves it to a new address; with --refuse it lacks one register. Measured values come from a text file the tester edits, one
 "register = value" a line, read again whenever it changes. After every write it dumps its
@@ -21,6 +22,7 @@ MODULE_INFO = 1600
 MODULE_ADDRESS = 3401
 CHARACTERS = 20000
 CALIBRATION = 9000
+NEL_COUNT = 2825  # 负载设置 offers 1 to 3 non-essential loads, no 0
 BUILT_IN = "控制器发电机市电"
 
 
@@ -48,7 +50,7 @@ class Device:
         for i in range(8):
             self.registers[MODULE_INFO + i] = name[2 * i] * 256 + name[2 * i + 1]
         self.registers.update({MODULE_INFO + 10: 12, MODULE_INFO + 12: 26, MODULE_INFO + 13: 12,
-                               MODULE_INFO + 14: 15, MODULE_ADDRESS: self.address,
+                               MODULE_INFO + 14: 15, MODULE_ADDRESS: self.address, NEL_COUNT: 3,
                                CHARACTERS: len(BUILT_IN), CHARACTERS + 1: len(BUILT_IN)})
         for i, c in enumerate(BUILT_IN):
             self.registers[CHARACTERS + 4 + i] = ord(c)

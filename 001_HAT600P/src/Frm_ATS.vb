@@ -2,6 +2,7 @@ Imports NorleNix
 
 Public Class Frm_ATS
     Private Sub Frm_Timers_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If Not Common.frToggled() Then Exit Sub
         If Common.ReadValueFlag Then
             ReadValue()
         Else

@@ -3,6 +3,7 @@ Imports NorleNix.Common
 Public Class Frm_Delay
 
     Private Sub Frm_Delay_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If Not frToggled() Then Exit Sub
         If ReadValueFlag Then
             ReadValue()
         Else

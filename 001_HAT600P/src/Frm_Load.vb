@@ -24,6 +24,7 @@ Public Class Frm_Load
 
 #End Region
     Private Sub Frm_Load_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If Not frToggled() Then Exit Sub
         If ReadValueFlag = True Then
             ReadValue()
             ChangeUI()

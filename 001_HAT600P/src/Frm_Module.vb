@@ -10,6 +10,7 @@ Public Class Frm_Module
     ''' control values into Define.
     ''' </summary>
     Private Sub Frm_Module_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If Not Common.frToggled() Then Exit Sub
         If Common.ReadValueFlag Then  'ReadValueFlag 为True就从sys中读取数据
             ReadValue()
         Else

@@ -2,6 +2,7 @@ Imports NorleNix.Common
 
 Public Class Frm_Network
     Private Sub Frm_Net_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If Not frToggled() Then Exit Sub
         If ReadValueFlag Then
             ReadValue()
         Else

@@ -2,6 +2,7 @@ Imports NorleNix
 
 Public Class Frm_Out_Relay_Com
     Private Sub Frm_Out_Relay_Com_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If Not frToggled() Then Exit Sub
         If ReadValueFlag = True Then
             initUI()
             ReadValue()

@@ -266,14 +266,11 @@ Public Class HAT660
         If fr Is Nothing Then Return
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        fr.AutoSize = True
-        ' GrowOnly: under Mono a maximized MDI child that also shrinks to its content lays itself
-        ' out again without end.
-        fr.AutoSizeMode = AutoSizeMode.GrowOnly
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
-        fr.WindowState = FormWindowState.Maximized
+        ' Maximized after Show: under Mono a child shown maximized raises VisibleChanged twice.
         fr.Show()
+        fr.WindowState = FormWindowState.Maximized
     End Sub
 
     Public Overrides Function SaveFile(ByVal FileName As String) As Boolean
@@ -290,8 +287,10 @@ Public Class HAT660
         ' Toggling Enabled raises EnabledChanged on the open form while ReadValueFlag is False.
         ' LoadFile does the same with the flag set to True.
         Common.ReadValueFlag = False
+        Common.frToggling = True
         fr.Enabled = False
         fr.Enabled = True
+        Common.frToggling = False
         Dim intIndex As Integer = 0
         setting = New System.Xml.XmlWriterSettings
         setting.Indent = True
@@ -459,8 +458,10 @@ Public Class HAT660
             End Try
 
             Common.ReadValueFlag = True
+            Common.frToggling = True
             fr.Enabled = False
             fr.Enabled = True
+            Common.frToggling = False
             LoadFile = True
 
         Catch ex As Exception

@@ -69,6 +69,22 @@ Public Class PageTests
     End Sub
 
     <Fact>
+    Public Sub APageThatCannotShowAValueSaysSoOnceUnderModalDialogs()
+        Define.IndataConfig(141) = 0
+        Dim failed As String = "负载设置 - WriteValue() Error!"
+        ' A second error mends the page, so that a page syncing again under each box stops.
+        Dim shown As List(Of String) = Dialogs(Sub()
+                                                   Main.TreeView1.SelectedNode = Main.TreeView1.Nodes("模块配置").Nodes("负载设置")
+                                                   Common.MsgboxShow("x")
+                                                   Common.fr.Close()
+                                               End Sub, handle:=Function(f)
+                                                                    If Program.Shown.Where(Function(text) text = failed).Count() > 1 Then CType(Common.fr, Frm_Load).ComboBox3.Text = "1"
+                                                                    Return False
+                                                                End Function)
+        Assert.Equal({failed, "x", failed}, shown)
+    End Sub
+
+    <Fact>
     Public Sub AtsPageShowsItsVoltageLimitsInVolts()
         Dim page As Frm_ATS = OpenPage(Of Frm_ATS)(Main)
         page.EditConfig_11.CValue = 110

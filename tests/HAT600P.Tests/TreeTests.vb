@@ -79,6 +79,14 @@ Public Class TreeTests
             Assert.Equal(node.Text, Common.fr.Text)
             Assert.Equal(node.Text, Main.Label1.Text)
             Assert.Equal(FormWindowState.Maximized, Common.fr.WindowState)
+            ' The page settles; one laid out again and again is stopped after ten sizes, so the test ends.
+            Dim page As Form = Common.fr, resized As Integer = 0
+            AddHandler page.SizeChanged, Sub()
+                                             resized += 1
+                                             If resized = 10 Then page.AutoSize = False
+                                         End Sub
+            Pump(Function() False, 0.1)
+            Assert.True(resized < 10, key)
             Assert.Single(Main.MdiChildren.Where(Function(f) Not f.IsDisposed))
         Next
     End Sub
