@@ -57,7 +57,8 @@ Public Class BigConfig
 
     ''' <summary>
     ''' Writes each register whose value differs from the device's, moving the progress bar from
-    ''' progress to progress + stepValue. Cancel stops it.
+    ''' progress to progress + stepValue. Cancel stops it. Once the module address (3401) is written,
+    ''' the device answers at the new one, and the link follows it.
     ''' </summary>
     Public Function WriteConfig(ByVal progress As Integer, ByVal stepValue As Integer) As Boolean
         Common.ExitButtonShow(True)
@@ -67,6 +68,7 @@ Public Class BigConfig
             If Config.IndataValue <> Config.ModValue Then
                 If Not Common.ReadWriteData(Common.ModAddr, 6, Config.Address, Config.IndataValue) Then Return False
                 Config.ModValue = Config.IndataValue
+                If Config.Address = Common.Addr_Config_3400 + 1 Then Common.ModAddr = Config.IndataValue
             End If
             Common.ProgressBarShow(progress + stepValue * (i + 1) \ ConfigList.Count)
         Next

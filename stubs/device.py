@@ -5,7 +5,7 @@ A Modbus RTU slave on a pseudo-terminal linked as a serial device the program li
 (default /dev/ttyUSB9). It answers functions 3, 5, 6 and 16 with CRC and exception replies,
 keeps what is written, reports the model name it is started with, and starts with calibration factors of 1000
 and a configuration every page can show (register 2825 = 3). It answers only at its
-address and only while the port is set to its baud rate and parity; a write of register 3401
+address and only while the port is set to its baud rate (a pseudo-terminal takes no parity); a write of register 3401
 moves it to a new address; with --refuse it lacks one register. Measured values come from a text file the tester edits, one
 "register = value" a line, read again whenever it changes. After every write it dumps its
 registers and coils ("r<register>=<value>", "c<coil>=<value>", "address=<n>") to a file.
@@ -117,10 +117,7 @@ class Device:
             self.moved_to = self.registers[MODULE_ADDRESS]
 
     def line_matches(self, slave):
-        attributes = termios.tcgetattr(slave)
-        parity = {"N": 0, "E": termios.PARENB, "O": termios.PARENB | termios.PARODD}[self.args.parity]
-        return (attributes[5] == getattr(termios, "B%d" % self.args.baud)
-                and attributes[2] & (termios.PARENB | termios.PARODD) == parity)
+        return termios.tcgetattr(slave)[5] == getattr(termios, "B%d" % self.args.baud)
 
     def serve(self):
         master, slave = os.openpty()
@@ -167,7 +164,6 @@ def main():
     parser.add_argument("--model", default="HAT660S")
     parser.add_argument("--addr", type=int, default=1)
     parser.add_argument("--baud", type=int, default=9600)
-    parser.add_argument("--parity", choices="NEO", default="N")
     parser.add_argument("--values", help="measured values, 'register = value' a line")
     parser.add_argument("--dump", help="where to write the registers after each write")
     parser.add_argument("--refuse", type=int, help="a register the device lacks: requests touching it get exception 2")

@@ -80,6 +80,8 @@ Partial Public Class FrmMain
             ' The trailing dash joins this text to the model name shown in the next status label.
             TXTConnToolStripStatusLabel.Text = Common.Info(Parameter.info_Text.已连接) & "-"
             ModConnToolStripStatusLabel.Text = ContrMonitorName
+            ' The address box shows the address the link uses, unless the user is typing one.
+            If Not ModAddrToolStripComboBox.Focused Then ModAddrToolStripComboBox.Text = ModAddr
 
             ' The model label flashes yellow while the connected controller's model differs from
             ' the configured one; when they match it is cleared to transparent.
@@ -617,6 +619,7 @@ Partial Public Class FrmMain
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         If ComboBox1.Tag = True Then Exit Sub
         NewContr([Enum].Parse(GetType(Enum_ContrName), ComboBox1.Text), ComboBox1.Text, True)
+        Label2.Text = Common.ContrConfigName
         LoadTree()
     End Sub
 

@@ -50,9 +50,13 @@ Public Class ConfigTests
         Main.TreeView1.SelectedNode = Main.TreeView1.Nodes("模块配置").Nodes("交流设置").Nodes("延时")
         CType(Common.fr, Frm_Delay).EditConfig_3.CValue = 66
         Define.Config_string.控制器描述1 = "一号发电机A"
+        Define.IndataConfig(232) = 5
+        Define.IndataConfig(PY_Net) = 11
         Dim seen As List(Of String) = Write(Function() Shown.Contains("模块配置写入完成"))
         Assert.Equal("确认将配置写入模块？非专业人员请勿操作！", seen(0))
         Assert.Equal(66, Stub.Value("r2002"))
+        Assert.Equal({5, 11}, {Stub.Value("address"), Stub.Value("r3600")})
+        Assert.True(Pump(Function() Main.ModAddrToolStripComboBox.Text = "5", 3))
         Define.IndataConfig(2) = 0
         Define.Config_string.控制器描述1 = ""
         Read(Function() Shown.Contains("读取配置完成"))
@@ -68,6 +72,8 @@ Public Class ConfigTests
         Dim seen As List(Of String) = Write(Function() Shown.Count > 0)
         Assert.Equal({"请选择正确的控制器型号"}, seen)
         Assert.Equal(0, Stub.Value("r2002"))
+        Read(Function() Shown.Contains("读取配置完成"))
+        Assert.Equal("HAT660S", Main.ComboBox1.Text)
     End Sub
 
     <Fact>
@@ -109,6 +115,7 @@ Public Class ConfigTests
         page.Button25.PerformClick()
         Assert.True(Pump(Function() Stub.Value("address") = 7 And Common.ModAddr = 7, 10))
         Assert.False(Pump(Function() Common.Com_Err, 2))
+        Assert.Equal("7", Main.ModAddrToolStripComboBox.Text)
         Common.ModAddr = 1
     End Sub
 End Class
