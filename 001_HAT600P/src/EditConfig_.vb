@@ -31,6 +31,7 @@ Public Class EditConfig_
         Me.Size = New Size(696, 29)
         Me.Controls.AddRange(New Control() {NumValue, TrkValue, LblUnit, LblRange, LblView, LblName})
         AddHandler NumValue.ValueChanged, AddressOf NumValue_ValueChanged
+        AddHandler NumValue.Validating, AddressOf NumValue_Validating
         AddHandler TrkValue.Scroll, AddressOf TrkValue_Scroll
         PlaceControls()
     End Sub
@@ -206,6 +207,15 @@ Public Class EditConfig_
     Private Sub NumValue_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         If Updating Then Exit Sub
         CValue = CLng(Math.Round(NumValue.Value * _CNTScale))
+    End Sub
+
+    ''' <summary>
+    ''' The typed text, when the box is left. Mono's NumericUpDown drops a one-key edit made after
+    ''' code set its text to what it already was.
+    ''' </summary>
+    Private Sub NumValue_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+        Dim typed As Decimal
+        If Decimal.TryParse(NumValue.Text, typed) Then NumValue.Value = Math.Min(Math.Max(typed, NumValue.Minimum), NumValue.Maximum)
     End Sub
 
     Private Sub TrkValue_Scroll(ByVal sender As Object, ByVal e As EventArgs)

@@ -36,6 +36,9 @@ Public Class PageTests
     Public Sub ModulePageKeepsItsEditsAndDescriptions()
         Dim page As Frm_Module = OpenPage(Of Frm_Module)(Main)
         Assert.Equal(Define.IndataConfig(232), page.EditConfig_1.CValue)
+        page.EditConfig_1.Controls.OfType(Of NumericUpDown)().Single().Text = "9"
+        page.ValidateChildren()
+        Assert.Equal(9, page.EditConfig_1.CValue)
         Assert.Equal("输入控制器描述", page.TextBox2.Text)
         page.EditConfig_1.CValue = 7
         page.TextBox2.Text = "一二三四五六七八九十abc"
