@@ -52,7 +52,7 @@ Public Class Common
     Public Const Addr_Config_3400 As UShort = 3400
     Public Const Addr_EventLog As UShort = 4000
     Public Const Addr_MoreEventLog As UShort = 5000
-    Public Const Addr_LangString As UShort = 6000
+    Public Const Addr_LangString As UShort = 7000
     Public Const Addr_Adjust_9000 As UShort = 9000
     Public Const Addr_Fun_05 As UShort = 15000
     Public Const Addr_ZK As UShort = 20000

@@ -68,13 +68,15 @@ namespace HAT600Reserv2
         private void Button15_Click(object sender, global::System.EventArgs e)
         {
             Common_880.ShowPassWordInPutAdjust();
+            if (ComboBox1.SelectedIndex < 0)
+            {
+                return;
+            }
             if (NorleNix.Common.ComCmd.WriteJZData != 0u)
             {
                 return;
             }
             Define_880.JZDataBuf = new ushort[1];
-            // There is no selection check here. A SelectedIndex of -1 makes this checked cast
-            // throw OverflowException.
             Define_880.JZDataBuf[0] = checked((ushort)ComboBox1.SelectedIndex);
             NorleNix.Common.ComCmd.WriteJZData = checked((uint)(0 + Mod_Enum_880.Addr_Config_3400 + 6));
         }
@@ -100,13 +102,15 @@ namespace HAT600Reserv2
         private void Button18_Click(object sender, global::System.EventArgs e)
         {
             Common_880.ShowPassWordInPutAdjust();
+            if (ComboBox4.SelectedIndex < 0)
+            {
+                return;
+            }
             if (NorleNix.Common.ComCmd.WriteJZData != 0u)
             {
                 return;
             }
             Define_880.JZDataBuf = new ushort[1];
-            // There is no selection check here. A SelectedIndex of -1 makes this checked cast
-            // throw OverflowException.
             Define_880.JZDataBuf[0] = checked((ushort)ComboBox4.SelectedIndex);
             NorleNix.Common.ComCmd.WriteJZData = checked((uint)(0 + Mod_Enum_880.Addr_Config_3400 + 9));
         }

@@ -48,8 +48,17 @@ Public Class LogTests
         Assert.Equal(0, grid.Rows.Count)
     End Sub
 
+    Private Sub WriteTheLanguagePack()
+        Mod_RWWord.ZK = New Mod_RWWord._ZK
+        Common.ComCmd.ReadUcode = True
+        Assert.True(Pump(Function() Mod_RWWord.ZK.StrWord <> "", 10))
+        Main.写入语言包ToolStripMenuItem.PerformClick()
+        Assert.True(Pump(Function() Not Common.ComCmd.WriteLangString, 20))
+    End Sub
+
     <Fact>
-    Public Sub TheDataAnalysisLogIsReadInTwoBatchesAndCleared()
+    Public Sub TheDataAnalysisLogIsReadInTwoBatchesAndClearedBesideTheLanguagePack()
+        WriteTheLanguagePack()
         Record(Addr_MoreEventLog, 7)
         Record(Mod_EventLog.MoreEventRecord_SmallAddr, 9)
         Main.TreeView1.SelectedNode = Main.TreeView1.Nodes("模块监控").Nodes("数据分析")
@@ -63,6 +72,7 @@ Public Class LogTests
         Assert.Contains("清除历史记录成功", Click("清除", "清除历史记录成功"))
         Assert.Equal(0, Stub.Value("r" & Addr_MoreEventLog))
         Assert.Equal(0, grid.Rows.Count)
+        Assert.Equal(AscW("N"c) * 256 + AscW("o"c), Stub.Value("r" & Addr_LangString))
     End Sub
 
     <Fact>
@@ -74,11 +84,7 @@ Public Class LogTests
 
     <Fact>
     Public Sub TheLanguagePackLeavesItsStringsAndCharactersInTheDevice()
-        Mod_RWWord.ZK = New Mod_RWWord._ZK
-        Common.ComCmd.ReadUcode = True
-        Assert.True(Pump(Function() Mod_RWWord.ZK.StrWord <> "", 10))
-        Main.写入语言包ToolStripMenuItem.PerformClick()
-        Assert.True(Pump(Function() Not Common.ComCmd.WriteLangString, 20))
+        WriteTheLanguagePack()
         Assert.Equal(AscW("N"c) * 256 + AscW("o"c), Stub.Value("r" & Addr_LangString))
         Assert.True(Stub.Value("r20001") > Stub.Value("r20000"))
         Mod_RWWord.ZK.StrWord = ""

@@ -110,9 +110,10 @@ Public Class ReservedTests
         page.ComboBox5.SelectedIndex = 3
         Dialogs(Sub() page.Button10.PerformClick(), DialogResult.OK, Password("8888"))
         Assert.True(Pump(Function() Stub.Value("r3407") = 3, 5))
-        Dialogs(Sub() page.Button16.PerformClick(), DialogResult.OK, Password("8888"))
-        Assert.Equal(0UI, Common.ComCmd.WriteJZData)
-        Assert.Throws(Of OverflowException)(Sub() Dialogs(Sub() page.Button15.PerformClick(), DialogResult.OK, Password("8888")))
+        For Each nothingChosen As Button In {page.Button16, page.Button15, page.Button18}
+            Dialogs(Sub() nothingChosen.PerformClick(), DialogResult.OK, Password("8888"))
+            Assert.Equal(0UI, Common.ComCmd.WriteJZData)
+        Next
         page.Close()
     End Sub
 
