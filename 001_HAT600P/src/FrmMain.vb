@@ -168,10 +168,12 @@ Partial Public Class FrmMain
                     NewContr(Enum_ContrName.HAT660B, "HAT660B", False)
                 Case "HAT660S"
                     NewContr(Enum_ContrName.HAT660S, "HAT660S", False)
+                Case "HAT600PBI", "HAT600PI", "HAT600PB", "HAT600P", "HAT600PS"
+                    NewContr([Enum].Parse(GetType(Enum_ContrName), ContrMonitorName), ContrMonitorName, False)
                 Case Else
-                    ' Only the three HAT660 names are matched here. Any other monitored name that
-                    ' differs from the configured one ends the handler before a read is requested
-                    ' and before ComboBox1.Tag is set back to False.
+                    ' Any other monitored name that differs from the configured one ends the
+                    ' handler before a read is requested.
+                    ComboBox1.Tag = False
                     Exit Sub
             End Select
             ComboBox1.Tag = False
@@ -225,7 +227,7 @@ Partial Public Class FrmMain
                 ' warning form.
                 If ((OperatePower = 0 Or OperatePower = 3) And ContrConfigName <> "HAT600PBI" And ContrConfigName <> "HAT600PI" And ContrConfigName <> "HAT600PB" And ContrConfigName <> "HAT600P" And ContrConfigName <> "HAT600PS") Then
                     inPw.TopMost = True
-                    inPw.ShowDialog(NorleNix.Common.Frm_MDI)
+                    If inPw.ShowDialog(NorleNix.Common.Frm_MDI) <> System.Windows.Forms.DialogResult.OK Then Exit Sub
                 End If
                 ' Both confirmation paths run the same steps in the same order: clear
                 ' ReadValueFlag, call UI_Set_fr_From, raise WConfig, then set WorkNum to 3. Keep
@@ -314,6 +316,7 @@ Partial Public Class FrmMain
             ToolStripTextBox4.Text = ""
             ToolStripLabel4.Visible = False
             ToolStripTextBox4.Visible = False
+            MsgBox(Common.Info(Parameter.info_Text.文件保存失败), MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Common.Info(Parameter.info_Text.警告))
         End Try
 
 

@@ -224,15 +224,15 @@ Public Class Frm_DateTime_1
     Private Sub PCTime_Command_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PCTime_Command.Click
         If NorleNix.Common.ComCmd.WriteJZData Then Exit Sub
         ReDim Define.JZDataBuf(6)
-        ' The pickers are ignored here. The PC clock is read field by field, so a second that
-        ' rolls over between reads can mix two moments.
-        Define.JZDataBuf(0) = Val(Now.Year.ToString.Substring(2))
-        Define.JZDataBuf(1) = Now.Month
-        Define.JZDataBuf(2) = Now.Day
+        ' The pickers are ignored here. The PC clock is read once, so every field is of one moment.
+        Dim pcNow As Date = Now
+        Define.JZDataBuf(0) = Val(pcNow.Year.ToString.Substring(2))
+        Define.JZDataBuf(1) = pcNow.Month
+        Define.JZDataBuf(2) = pcNow.Day
         Define.JZDataBuf(3) = 65535
-        Define.JZDataBuf(4) = Now.Hour
-        Define.JZDataBuf(5) = Now.Minute
-        Define.JZDataBuf(6) = Now.Second
+        Define.JZDataBuf(4) = pcNow.Hour
+        Define.JZDataBuf(5) = pcNow.Minute
+        Define.JZDataBuf(6) = pcNow.Second
         NorleNix.Common.ComCmd.WriteJZData = 1100
     End Sub
 

@@ -323,7 +323,7 @@ Public Class Frm_Load
                 ' queue is cleared. The average therefore only covers an unbroken run of overload
                 ' samples.
                 If BitByteN(BitData(7), 4) = True Then
-                    Label6.Text = "A相电流:" & RealTimeData(40) & "1路过载电流" & EditConfig_2.CValue & EditConfig_6.CValue & "%"
+                    Label6.Text = "A相电流:" & RealTimeData(40) & "1路过载电流" & EditConfig_2.CValue & "*" & EditConfig_6.CValue & "%"
                     If RealTimeData(40) > ((EditConfig_2.CValue * EditConfig_6.CValue) / 10) Then
                         IDMT(RealTimeData(40), EditConfig_2.CValue, EditConfig_6.CValue, EditConfig_8.CValue)
 
@@ -331,7 +331,7 @@ Public Class Frm_Load
                         queueArray.Clear()
                     End If
                 ElseIf BitByteN(BitData(7), 5) = True Then
-                    Label6.Text = "A相电流:" & RealTimeData(40) & "2路过载电流" & EditConfig_3.CValue & EditConfig_6.CValue & "%"
+                    Label6.Text = "A相电流:" & RealTimeData(40) & "2路过载电流" & EditConfig_3.CValue & "*" & EditConfig_6.CValue & "%"
                     If RealTimeData(40) > (EditConfig_3.CValue * EditConfig_6.CValue) / 10 Then
                         IDMT(RealTimeData(40), EditConfig_3.CValue, EditConfig_6.CValue, EditConfig_8.CValue)
                     Else

@@ -80,7 +80,11 @@ Public Class AdjustTests
         Dim page As HAT600P.frmAdjust = OpenAdjust("HAT600PS", DialogResult.OK)
         page.NumericUpDown13.Value = 126
         page.Button24.PerformClick()
+        page.NumericUpDown10.Value = 400
+        Dim kept As Integer = Stub.Value("r9004")
+        page.Button13.PerformClick()
         Assert.True(Pump(Function() Stub.Value("r9013") = 1050, 5))
+        Assert.Equal(kept, Stub.Value("r9004"))
         Main.TreeView1.SelectedNode = Main.TreeView1.Nodes("模块校准").Nodes("通讯设置")
         Main.TreeView1.SelectedNode = Main.TreeView1.Nodes("模块校准").Nodes("数据校准")
         Assert.Equal(126D, CType(Common.fr, HAT600P.frmAdjust).NumericUpDown13.Value)

@@ -91,13 +91,17 @@ Public Class ConfigTests
         Common.OperatePower = 0
         Define.InitValue(5) = "8888"
         Define.IndataConfig(2) = 99
-        Dim password As String = "1234"
+        Dim password As String = Nothing
         Dim enter As Func(Of Form, Boolean) = Function(f)
                                                    If TypeOf f IsNot inPw Then Return False
+                                                   If password Is Nothing Then f.DialogResult = DialogResult.Cancel : Return True
                                                    CType(f, inPw).TxtPassword.Text = password
                                                    CType(f, inPw).AcceptButton.PerformClick()
                                                    Return True
                                                End Function
+        Write(Function() True, enter)
+        Assert.False(Common.ComCmd.WConfig)
+        password = "1234"
         Write(Function() Not Common.ComCmd.WConfig And Common.WorkNum > 4, enter)
         Assert.Equal(0, Common.OperatePower)
         Assert.Equal(0, Stub.Value("r2002"))

@@ -67,6 +67,15 @@ Public Class TreeTests
         Main.ComboBox1.Text = "HAT660S"
         Main.TreeView1.SelectedNode = Main.TreeView1.Nodes("模块校准").Nodes("数据校准")
         Assert.Equal("HAT660.frmAdjust", Common.fr.GetType().FullName)
+        Common.Com_Err = False
+        Common.ContrMonitorName = "HAT600PS"
+        Main.TmrWork_Tick(Nothing, Nothing)
+        Main.ReadToolStripButton.PerformClick()
+        Common.Com_Err = True
+        Common.ComCmd = New Common._ComCmd
+        Assert.Equal("HAT600PS", Common.ContrConfigName)
+        Main.ComboBox1.Text = "HAT660B"
+        Assert.Equal("HAT660B", Common.ContrConfigName)
     End Sub
 
     <Fact>
