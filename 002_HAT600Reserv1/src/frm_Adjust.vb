@@ -130,6 +130,10 @@ Partial Public Class frm_Adjust
             Label30.Text = "---"
             Label29.Text = "---"
 
+            Label42.Text = "---"
+            Label44.Text = "---"
+            Label46.Text = "---"
+
             Label39.Text = "---"
             Label52.Text = "---"
             Label53.Text = "---"
