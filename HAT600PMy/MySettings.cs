@@ -2,8 +2,6 @@ using System;
 using System.Windows.Forms;
 using System.ComponentModel;
 using System.Diagnostics;
-using System.Threading;
-using System.Runtime.CompilerServices;
 using Microsoft.VisualBasic.ApplicationServices;
 using Microsoft.VisualBasic.CompilerServices;
 
@@ -21,7 +19,7 @@ namespace HAT600P.My
 		/// </summary>
 		private static MySettings defaultInstance = (MySettings)global::System.Configuration.SettingsBase.Synchronized(new MySettings());
 		
-		private static object addedHandlerLockObject = RuntimeHelpers.GetObjectValue(new object());
+		private static object addedHandlerLockObject = new object();
 		
 		[global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
 		public MySettings()
@@ -30,7 +28,7 @@ namespace HAT600P.My
 		
 		[EditorBrowsable(EditorBrowsableState.Advanced)]
 		[global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
-		private static void AutoSaveSettings(System.Object sender, EventArgs e)
+		private static void AutoSaveSettings(object sender, EventArgs e)
 		{
 			// Saving also depends on the application-level SaveMySettingsOnExit switch. When it is
 			// false, changes made during the session are lost unless Save is called elsewhere.
@@ -50,18 +48,13 @@ namespace HAT600P.My
 				// attach AutoSaveSettings only once. Attaching it twice would save twice at
 				// shutdown.
 				if (!addedHandler) {
-					object obj = addedHandlerLockObject;
-					ObjectFlowControl.CheckForSyncLockOnValueType(obj);
-					Monitor.Enter(obj);
-					try {
+					lock (addedHandlerLockObject) {
 						if (!addedHandler) {
 							MyProject.Application.Shutdown += new ShutdownEventHandler(MySettings.AutoSaveSettings);
 							// The flag is set only after the handler is attached. If the +=
 							// throws, a later call tries to attach it again.
 							addedHandler = true;
 						}
-					} finally {
-						Monitor.Exit(obj);
 					}
 				}
 				return defaultInstance;
@@ -79,7 +72,7 @@ namespace HAT600P.My
 			get {
 				// Conversions.ToInteger throws if the stored value cannot be converted, for
 				// example after the user config file has been hand-edited.
-				return (int)Conversions.ToInteger(this["Series0"]);
+				return Conversions.ToInteger(this["Series0"]);
 			}
 			set {
 				this["Series0"] = value;
@@ -91,7 +84,7 @@ namespace HAT600P.My
 		[global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
 		public int Series1 {
 			get {
-				return (int)Conversions.ToInteger(this["Series1"]);
+				return Conversions.ToInteger(this["Series1"]);
 			}
 			set {
 				this["Series1"] = value;
@@ -103,7 +96,7 @@ namespace HAT600P.My
 		[global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
 		public int Series2 {
 			get {
-				return (int)Conversions.ToInteger(this["Series2"]);
+				return Conversions.ToInteger(this["Series2"]);
 			}
 			set {
 				this["Series2"] = value;
@@ -129,7 +122,7 @@ namespace HAT600P.My
 			get {
 				// The stored value must fit in a byte, 0 to 255. Anything outside that range makes
 				// Conversions.ToByte throw when the property is read.
-				return (byte)Conversions.ToByte(this["ModAddr"]);
+				return Conversions.ToByte(this["ModAddr"]);
 			}
 			set {
 				this["ModAddr"] = value;
@@ -141,7 +134,7 @@ namespace HAT600P.My
 		[global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
 		public byte Language {
 			get {
-				return (byte)Conversions.ToByte(this["Language"]);
+				return Conversions.ToByte(this["Language"]);
 			}
 			set {
 				this["Language"] = value;
@@ -205,7 +198,7 @@ namespace HAT600P.My
 		[global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
 		public int BaudRate {
 			get {
-				return (int)Conversions.ToInteger(this["BaudRate"]);
+				return Conversions.ToInteger(this["BaudRate"]);
 			}
 			set {
 				this["BaudRate"] = value;
@@ -217,7 +210,7 @@ namespace HAT600P.My
 		[global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
 		public int Parity {
 			get {
-				return (int)Conversions.ToInteger(this["Parity"]);
+				return Conversions.ToInteger(this["Parity"]);
 			}
 			set {
 				this["Parity"] = value;
@@ -229,7 +222,7 @@ namespace HAT600P.My
 		[global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
 		public bool Log {
 			get {
-				return (bool)Conversions.ToBoolean(this["Log"]);
+				return Conversions.ToBoolean(this["Log"]);
 			}
 			set {
 				this["Log"] = value;
@@ -245,7 +238,7 @@ namespace HAT600P.My
 		[global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
 		public int ip1 {
 			get {
-				return (int)Conversions.ToInteger(this["ip1"]);
+				return Conversions.ToInteger(this["ip1"]);
 			}
 			set {
 				this["ip1"] = value;
@@ -257,7 +250,7 @@ namespace HAT600P.My
 		[global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
 		public int ip2 {
 			get {
-				return (int)Conversions.ToInteger(this["ip2"]);
+				return Conversions.ToInteger(this["ip2"]);
 			}
 			set {
 				this["ip2"] = value;
@@ -269,7 +262,7 @@ namespace HAT600P.My
 		[global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
 		public int ip3 {
 			get {
-				return (int)Conversions.ToInteger(this["ip3"]);
+				return Conversions.ToInteger(this["ip3"]);
 			}
 			set {
 				this["ip3"] = value;
@@ -281,7 +274,7 @@ namespace HAT600P.My
 		[global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
 		public int ip4 {
 			get {
-				return (int)Conversions.ToInteger(this["ip4"]);
+				return Conversions.ToInteger(this["ip4"]);
 			}
 			set {
 				this["ip4"] = value;
