@@ -69,23 +69,15 @@ Public Module WorkMain_820
                         Exit Sub
                     End If
                     InData.CopyTo(Define_820.RealTimeByteData, 0)
-                    Dim b As UInt16
-                    Dim n As UInt16
-
-                    b = Define_820.RealTimeByteData(0)
-                    n = 2
-                    ' SharedFun.BitByteN tests bit n of the first status byte: n = 2 sets the
-                    ' fault flag and n = 1 sets the warning flag. Both are rewritten on every
-                    ' successful poll.
-                    If SharedFun.BitByteN(b, n) Then
+                    ' Bit 2 of the first status word sets the fault flag and bit 1 the warning
+                    ' flag. Both are rewritten on every successful poll.
+                    If SharedFun.BitByteN(Define_820.RealTimeByteData(0), 2) Then
                         Common.公共故障报警 = True
                     Else
                         Common.公共故障报警 = False
                     End If
 
-                    b = Define_820.RealTimeByteData(0)
-                    n = 1
-                    If SharedFun.BitByteN(b, n) Then
+                    If SharedFun.BitByteN(Define_820.RealTimeByteData(0), 1) Then
                         Common.公共警告报警 = True
                     Else
                         Common.公共警告报警 = False
@@ -246,9 +238,7 @@ Public Module WorkMain_820
                         ProgressBarShow(-1)
                         MsgboxShow(Common_820.Info(ParaSet_820.info_Text.读历史记录成功))
                         If TypeOf fr Is Frm_Event Then
-                            Dim frm As Frm_Event
-                            frm = CType(fr, Frm_Event)
-                            frm.UI_ReadLog()
+                            CType(fr, Frm_Event).UI_ReadLog()
                         End If
                     Else
 
@@ -268,8 +258,7 @@ Public Module WorkMain_820
                         Else
                             MsgboxShow(Common_820.Info(ParaSet_820.info_Text.清除历史记录成功))
                             If TypeOf fr Is Frm_Event Then
-                                Dim frm As Frm_Event = fr
-                                frm.ClearDatagridView()
+                                CType(fr, Frm_Event).ClearDatagridView()
                             End If
                         End If
                     End If
@@ -330,7 +319,7 @@ Public Module WorkMain_820
                 Case 13 '字库 -设置默认的第一个字符
                     If Not Common.ComCmd.ReadUcode Then Exit Sub
                     Common.ComCmd.ReadUcode = False
-                    If Not HAT600Reserv1.Common_820.ReadWriteData(Common.ModAddr, 3, 20000, 4, 0, -1, 100) Then
+                    If Not HAT600Reserv1.Common_820.ReadWriteData(Common.ModAddr, 3, Common.Addr_ZK, 4, 0, -1, 100) Then
                         Common.WorkNum = 0
                         Exit Sub
                     End If
@@ -347,7 +336,7 @@ Public Module WorkMain_820
                     If ZK.ZK_Num_CountHZ < ZK.ZK_Num_FixedHZ Then
                         ZK.ZK_Num_CountHZ = ZK.ZK_Num_FixedHZ
                     End If
-                    If Not HAT600Reserv1.Common_820.ReadWriteData(Common.ModAddr, 3, 20004, CUShort(ZK.ZK_Num_CountHZ), 0, -1, 100) Then
+                    If Not HAT600Reserv1.Common_820.ReadWriteData(Common.ModAddr, 3, Common.Addr_ZK + 4, CUShort(ZK.ZK_Num_CountHZ), 0, -1, 100) Then
                         Common.WorkNum = 0
                         Exit Sub
                     End If
@@ -425,8 +414,7 @@ Public Module WorkMain_820
                         Else
                             MsgboxShow(Common_820.Info(ParaSet_820.info_Text.清除历史记录成功))
                             If TypeOf fr Is Frm_DataAnalysis Then
-                                Dim frm As Frm_DataAnalysis = fr
-                                frm.ClearLog_Handler()
+                                CType(fr, Frm_DataAnalysis).ClearLog_Handler()
                             End If
                         End If
                     End If

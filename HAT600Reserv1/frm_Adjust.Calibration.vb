@@ -198,7 +198,7 @@ Partial Public Class frm_Adjust
         JZDataBuf(8) = 1000
 
 
-        ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 4)
+        ComCmd.WriteJZData = Addr_Adjust_9000 + 4
 
         Me.Err.Clear()
     End Sub
@@ -216,7 +216,7 @@ Partial Public Class frm_Adjust
         ReDim JZDataBuf(0)
         JZDataBuf(0) = NumericUpDown13.Value * 10 * JZCSData(13) / RealTimeData(40)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 13)
+            ComCmd.WriteJZData = Addr_Adjust_9000 + 13
             Me.Err.SetError(NumericUpDown13, "")
         Else
             MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -236,7 +236,7 @@ Partial Public Class frm_Adjust
         ReDim JZDataBuf(0)
         JZDataBuf(0) = NumericUpDown18.Value * 10 * JZCSData(14) / RealTimeData(41)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 14)
+            ComCmd.WriteJZData = Addr_Adjust_9000 + 14
             Me.Err.SetError(NumericUpDown18, "")
         Else
             MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -256,7 +256,7 @@ Partial Public Class frm_Adjust
         ReDim JZDataBuf(0)
         JZDataBuf(0) = NumericUpDown17.Value * 10 * JZCSData(15) / RealTimeData(42)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 15)
+            ComCmd.WriteJZData = Addr_Adjust_9000 + 15
             Me.Err.SetError(NumericUpDown17, "")
         Else
             MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -279,7 +279,7 @@ Partial Public Class frm_Adjust
         JZDataBuf(1) = 1000
         JZDataBuf(2) = 1000
 
-        ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 13)
+        ComCmd.WriteJZData = Addr_Adjust_9000 + 13
 
         Me.Err.Clear()
 
@@ -336,7 +336,7 @@ Partial Public Class frm_Adjust
 
         JZDataBuf(3) = 65535
 
-        ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 13)
+        ComCmd.WriteJZData = Addr_Adjust_9000 + 13
 
     End Sub
 
@@ -353,7 +353,7 @@ Partial Public Class frm_Adjust
         ReDim JZDataBuf(0)
         JZDataBuf(0) = NumericUpDown14.Value * 10 * JZCSData(17) / RealTimeData(80)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 17)
+            ComCmd.WriteJZData = Addr_Adjust_9000 + 17
             Me.Err.SetError(NumericUpDown14, "")
         Else
             MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -373,7 +373,7 @@ Partial Public Class frm_Adjust
         ReDim JZDataBuf(0)
         JZDataBuf(0) = 1000
 
-        ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 17)
+        ComCmd.WriteJZData = Addr_Adjust_9000 + 17
 
 
     End Sub
@@ -391,7 +391,7 @@ Partial Public Class frm_Adjust
         ReDim JZDataBuf(0)
         JZDataBuf(0) = NumericUpDown14.Value * 10 * JZCSData(17) / RealTimeData(80)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 17)
+            ComCmd.WriteJZData = Addr_Adjust_9000 + 17
         Else
             MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
         End If
@@ -407,7 +407,7 @@ Partial Public Class frm_Adjust
 
         ReDim JZDataBuf(0)
         JZDataBuf(0) = NumericUpDown15.Value * 10
-        ComCmd.WriteJZData = CUInt(Addr_ModuleInfo + 10)
+        ComCmd.WriteJZData = Addr_ModuleInfo + 10
 
     End Sub
 
@@ -422,7 +422,7 @@ Partial Public Class frm_Adjust
         JZDataBuf(0) = DateTimePicker1.Value.Year
         JZDataBuf(1) = DateTimePicker1.Value.Month
         JZDataBuf(2) = DateTimePicker1.Value.Day
-        ComCmd.WriteJZData = CUInt(Addr_ModuleInfo + 12L)
+        ComCmd.WriteJZData = Addr_ModuleInfo + 12
     End Sub
 
     Private Sub LoadXSValue()
@@ -519,9 +519,7 @@ Partial Public Class frm_Adjust
 
         ReDim JZDataBuf(0)
         Try
-            Dim c As Integer
-            c = CInt(Cint16(CUShort(NumericUpDown19.Value * 10)) - Cint16(RealTimeData(78)) + Cint16(JZCSData(18)))
-            JZDataBuf(0) = Cuint16(c)
+            JZDataBuf(0) = Cuint16(Cint16(CUShort(NumericUpDown19.Value * 10)) - Cint16(RealTimeData(78)) + Cint16(JZCSData(18)))
         Catch ex As Exception
             JZDataBuf(0) = 201
         End Try
@@ -529,7 +527,7 @@ Partial Public Class frm_Adjust
         If JZDataBuf(0) < 65336 And JZDataBuf(0) > 200 Then
             MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
         Else
-            ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 18)
+            ComCmd.WriteJZData = Addr_Adjust_9000 + 18
         End If
     End Sub
 
@@ -547,7 +545,7 @@ Partial Public Class frm_Adjust
 
         JZDataBuf(0) = NumericUpDown14.Value * JZCSData(18) * 10 / (Math.Abs(JZCSData(18) - 1) + 1)
         If JZDataBuf(0) < 800 Or JZDataBuf(0) > 1400 Then
-            ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 18)
+            ComCmd.WriteJZData = Addr_Adjust_9000 + 18
         Else
             MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
         End If
@@ -565,7 +563,7 @@ Partial Public Class frm_Adjust
 
         ReDim JZDataBuf(0)
         JZDataBuf(0) = 0
-        ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 18)
+        ComCmd.WriteJZData = Addr_Adjust_9000 + 18
 
     End Sub
 
@@ -678,7 +676,7 @@ Partial Public Class frm_Adjust
         If ComCmd.WriteJZData <> 0 Then Return
         If JZCSFlag = False Then Return
         JZDataBuf = New UInt16() {1000, 1000, 1000, 65535, 65535, 65535, 1000, 1000, 1000}
-        ComCmd.WriteJZData = CUInt(Addr_Adjust_9000 + 1)
+        ComCmd.WriteJZData = Addr_Adjust_9000 + 1
         Me.Err.Clear()
     End Sub
 End Class

@@ -107,7 +107,7 @@ Partial Public Class frm_Adjust
         Common.ComCmd.times = 0
 
         DateTimePicker1.Value = Now
-        Common.debugPrint(CStr("" & FlowLayoutPanel1.Height), False)
+        Common.debugPrint("" & FlowLayoutPanel1.Height, False)
     End Sub
 
 
