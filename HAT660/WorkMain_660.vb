@@ -52,7 +52,7 @@ Module WorkMain_660
                             ' The new address is written to register 3401 at station 0. On success
                             ' the link follows it and the cycle restarts, but the monitor read below
                             ' still runs in this call.
-                            If ReadWriteData(0, 6, 3401, WriteModaddr) Then
+                            If ReadWriteData(0, 6, Addr_Config_3400 + 1, WriteModaddr) Then
                                 WorkNum = 0
                                 ModAddr = WriteModaddr
                                 WriteModaddr = 0
@@ -67,16 +67,12 @@ Module WorkMain_660
                     InData.CopyTo(RealTimeByteData, 0)
                     ' Flag 2 of the first monitor register drives the fault alarm, and flag 1
                     ' drives the warning.
-                    Dim bit As UInt16 = RealTimeByteData(0) '公共故障闪烁
-                    Dim n As UInt16 = 2
-                    If BitByteN(bit, n) Then
+                    If BitByteN(RealTimeByteData(0), 2) Then '公共故障闪烁
                         公共故障报警 = True
                     Else
                         公共故障报警 = False
                     End If
-                    bit = RealTimeByteData(0) '公共警告常亮
-                    n = 1
-                    If BitByteN(bit, n) Then
+                    If BitByteN(RealTimeByteData(0), 1) Then '公共警告常亮
                         公共警告报警 = True
                     Else
                         公共警告报警 = False
@@ -167,14 +163,14 @@ Module WorkMain_660
                     ' ReadJZData is not cleared here, so the read repeats every round while it
                     ' stays set.
                     If ComCmd.ReadJZData = False Then Exit Sub
-                    If Not (ReadWriteData(ModAddr, 3, 9000, 42)) Then WorkNum = 0 : Exit Sub
+                    If Not (ReadWriteData(ModAddr, 3, Addr_Adjust_9000, 42)) Then WorkNum = 0 : Exit Sub
                     For i = 0 To 41
                         JZCSData(i) = InData(i)
                     Next i
 
                     JZCSFlag = True
                 Case 6 '写整定
-                    If ComCmd.WriteJZData = False Then Exit Sub
+                    If ComCmd.WriteJZData = 0 Then Exit Sub
                     For i = 0 To UBound(JZDataBuf)
                         If JZDataBuf(i) <> &HFFFF Then
                             ' Register address is the low 16 bits of WriteJZData plus the index.
@@ -199,8 +195,7 @@ Module WorkMain_660
                         ProgressBarShow(-1)
                         MsgboxShow(Info(info_Text.读历史记录成功))
                         If TypeOf (fr) Is Frm_Event Then
-                            Dim fre1 As Frm_Event = fr
-                            fre1.UI_ReadLog()
+                            CType(fr, Frm_Event).UI_ReadLog()
                         End If
                     Else
                         ComCmd.ReadEventLog = False
@@ -213,8 +208,7 @@ Module WorkMain_660
                     If ClearEvent() Then
                         MsgboxShow(Info(info_Text.清除历史记录成功))
                         If TypeOf (fr) Is Frm_Event Then
-                            Dim fre1 As Frm_Event = fr
-                            fre1.ClearDatagridView()
+                            CType(fr, Frm_Event).ClearDatagridView()
                         End If
                     Else
                         MsgboxShow(Info(info_Text.清除历史记录失败))
@@ -227,11 +221,11 @@ Module WorkMain_660
                     If RemoteContorlFlag = 0 Then '开
                         ' RemoteControl is 1-based and maps to coil 15000 + RemoteControl - 1. For
                         ' example, 3 writes coil 15002. Function 5 takes only 0x0000 or 0xFF00.
-                        If Not (ReadWriteData(ModAddr, 5, 15000 + ComCmd.RemoteControl - 1, &H0)) Then WorkNum = 0 : Exit Sub
+                        If Not (ReadWriteData(ModAddr, 5, Addr_Fun_05 + ComCmd.RemoteControl - 1, &H0)) Then WorkNum = 0 : Exit Sub
                     ElseIf RemoteContorlFlag = -1 Then '保持
                         If Not (ReadWriteData(ModAddr, 6, ComCmd.RemoteControl - 1, RemoteContorlValue)) Then WorkNum = 0 : Exit Sub
                     Else '关闭
-                        If Not (ReadWriteData(ModAddr, 5, 15000 + ComCmd.RemoteControl - 1, &HFF00)) Then WorkNum = 0 : Exit Sub
+                        If Not (ReadWriteData(ModAddr, 5, Addr_Fun_05 + ComCmd.RemoteControl - 1, &HFF00)) Then WorkNum = 0 : Exit Sub
                     End If
                     ' After any command, RemoteContorlFlag is 1, so the next command takes the
                     ' last branch unless the flag is set again.
@@ -266,11 +260,10 @@ Module WorkMain_660
                     If ComCmd.ReadUcode = False Then Exit Sub
                     ComCmd.ReadUcode = False
 
-                    If Not (ReadWriteData(ModAddr, 3, 20000, 4)) Then WorkNum = 0 : Exit Sub
-                    Dim zz As UInt16 = InData(0)
+                    If Not (ReadWriteData(ModAddr, 3, Addr_ZK, 4)) Then WorkNum = 0 : Exit Sub
                     ' A first word above 1000 is not taken as a count. The table is then left
                     ' unchanged and only WStrWordUcodeFlag is set.
-                    If zz > 1000 Then
+                    If InData(0) > 1000 Then
                         ZK.WStrWordUcodeFlag = True
                     Else
                         ZK.ZK_Num_FixedHZ = InData(0)
@@ -278,7 +271,7 @@ Module WorkMain_660
                         ' The total is raised to at least the fixed count, so the read below never
                         ' covers fewer than the fixed characters.
                         If ZK.ZK_Num_CountHZ < ZK.ZK_Num_FixedHZ Then ZK.ZK_Num_CountHZ = ZK.ZK_Num_FixedHZ
-                        If Not (ReadWriteData(ModAddr, 3, 20004, ZK.ZK_Num_CountHZ)) Then WorkNum = 0 : Exit Sub
+                        If Not (ReadWriteData(ModAddr, 3, Addr_ZK + 4, ZK.ZK_Num_CountHZ)) Then WorkNum = 0 : Exit Sub
 
                         ' Both strings and the count are rebuilt from scratch on every load.
                         ZK.StrWord = ""
@@ -305,7 +298,7 @@ Module WorkMain_660
                     ComCmd.ReadUcode = False
 
                 Case 14
-                    If ComCmd.ReadMoreEventLog_Big = 0 And ComCmd.ReadMoreEventLog_Small = 0 Then Exit Sub
+                    If ComCmd.ReadMoreEventLog_Big = False And ComCmd.ReadMoreEventLog_Small = False Then Exit Sub
                     '先读大周期
                     If ComCmd.ReadMoreEventLog_Big Then
                         If ReadMoreEventlog_Big() Then
@@ -347,8 +340,7 @@ Module WorkMain_660
                         If ClearMoreEvent() Then
                             MsgboxShow(Info(info_Text.清除历史记录成功))
                             If TypeOf (fr) Is Frm_DataAnalysis Then
-                                Dim fre1 As Frm_DataAnalysis = fr
-                                fre1.ClearLog_Handler()
+                                CType(fr, Frm_DataAnalysis).ClearLog_Handler()
                             End If
                         Else
                             MsgboxShow(Info(info_Text.清除历史记录失败))

@@ -2,7 +2,7 @@
 ''' The sensors' curves: eight points of (resistance Ω, value) each, between which a reading is
 ''' taken as a straight line.
 ''' </summary>
-Public Module Mod_SersorPoint
+Public Module Mod_SensorPoint
     Public CurvePoint(7, 1) As Integer
 
     ''' <summary>A straight default curve: 0 Ω to 0 up to 700 Ω to 700.</summary>

@@ -12,7 +12,7 @@ Public Class HAT660
         ' LoadTree and SaveFile read ContrConfigName, so passing False keeps the tree and the
         ' saved ConName tied to the earlier model.
         Call Initvalue_660.SetInitvalue()
-        Call Mod_SersorPoint.Initial_CurvePoint()
+        Call Mod_SensorPoint.Initial_CurvePoint()
         ' These assignments run after SetInitvalue and Initial_CurvePoint, so the Sync values
         ' replace whatever those calls left in the six Input/Output fields. Moving them earlier
         ' would let the initialisation overwrite them.
@@ -434,7 +434,7 @@ Public Class HAT660
             ' If this element is missing, node is Nothing and the next line throws. The outer
             ' Catch then returns False before any block is loaded.
             node = xmlDoc.SelectSingleNode("//IFWriteContrPassword")
-            IFWriteContrPassword = IIf(Val(node.InnerText) = 1, True, False)
+            IFWriteContrPassword = (Val(node.InnerText) = 1)
 
             ' Blocks load in order, with no rollback. If a later block throws, earlier blocks
             ' already hold the file's values, yet LoadFile returns False.
