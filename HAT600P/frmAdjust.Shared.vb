@@ -122,7 +122,7 @@ Partial Public Class frmAdjust
     End Sub
 
     ''' <summary>
-    ''' Writes one channel's factor, reference × scale × factor ÷ reading, to register 9000 + jz;
+    ''' Writes one channel's factor, reference × scale × factor ÷ reading, to register Addr_Adjust_9000 + jz;
     ''' a factor outside 700–1300 is refused with the message.
     ''' </summary>
     Private Sub SetChannel(ByVal nud As NumericUpDown, ByVal scale As Integer, ByVal jz As Integer, ByVal reading As UInt16)
@@ -132,7 +132,7 @@ Partial Public Class frmAdjust
         If factor >= 700 And factor <= 1300 Then
             ReDim JZDataBuf(0)
             JZDataBuf(0) = factor
-            ComCmd.WriteJZData = 9000 + jz
+            ComCmd.WriteJZData = Addr_Adjust_9000 + jz
             Err.SetError(nud, "")
         Else
             MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -140,7 +140,7 @@ Partial Public Class frmAdjust
     End Sub
 
     ''' <summary>
-    ''' One key: the factors of consecutive channels from 9000 + first on, each {box, scale, reading
+    ''' One key: the factors of consecutive channels from Addr_Adjust_9000 + first on, each {box, scale, reading
     ''' index}; a channel that is Nothing, unread or refused keeps its factor (65535) and a refused
     ''' one is marked.
     ''' </summary>
@@ -161,15 +161,15 @@ Partial Public Class frmAdjust
                 Err.SetIconAlignment(nud, ErrorIconAlignment.MiddleLeft)
             End If
         Next
-        ComCmd.WriteJZData = 9000 + first
+        ComCmd.WriteJZData = Addr_Adjust_9000 + first
     End Sub
 
-    ''' <summary>Writes the given defaults from 9000 + first on (65535 leaves a register as it is).</summary>
+    ''' <summary>Writes the given defaults from Addr_Adjust_9000 + first on (65535 leaves a register as it is).</summary>
     Private Sub SetDefaults(ByVal first As Integer, ByVal ParamArray values() As UInt16)
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If (JZCSFlag = False) Then Exit Sub
         JZDataBuf = values
-        ComCmd.WriteJZData = 9000 + first
+        ComCmd.WriteJZData = Addr_Adjust_9000 + first
         Err.Clear()
     End Sub
 

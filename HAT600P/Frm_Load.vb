@@ -77,34 +77,34 @@ Public Class Frm_Load
     ''' </summary>
     Private Sub ReadValue()
         Try
-            CheckBox1.Checked = IIf(IndataConfig(116) = 1, True, False)
+            CheckBox1.Checked = (IndataConfig(116) = 1)
             EditConfig_1.CValue = IndataConfig(117)
             EditConfig_2.CValue = IndataConfig(118)
             EditConfig_3.CValue = IndataConfig(119)
             EditConfig_4.CValue = IndataConfig(120)
             EditConfig_5.CValue = IndataConfig(121)
-            CheckBox2.Checked = IIf(IndataConfig(122) = 1, True, False)
+            CheckBox2.Checked = (IndataConfig(122) = 1)
             EditConfig_6.CValue = IndataConfig(123)
             ComboBox1.SelectedIndex = IndataConfig(124)
             ComboBox2.SelectedIndex = IndataConfig(125)
             EditConfig_7.CValue = IndataConfig(126)
             EditConfig_8.CValue = IndataConfig(127)
 
-            CheckBox3.Checked = IIf(IndataConfig(133) = 1, True, False)
+            CheckBox3.Checked = (IndataConfig(133) = 1)
             EditConfig_9.CValue = IndataConfig(134)
             EditConfig_10.CValue = IndataConfig(135)
             EditConfig_11.CValue = IndataConfig(136)
             EditConfig_12.CValue = IndataConfig(137)
 
-            CheckBox4.Checked = IIf(IndataConfig(138) = 1, True, False)
+            CheckBox4.Checked = (IndataConfig(138) = 1)
             EditConfig_13.CValue = IndataConfig(139)
             EditConfig_14.CValue = IndataConfig(140)
             ' The NEL count is kept as the combo text "1"–"3", and WriteValue stores the text
             ' back.
             ComboBox3.Text = CType(IndataConfig(141), UInteger)
-            CheckBox5.Checked = IIf(IndataConfig(142) = 1, True, False)
+            CheckBox5.Checked = (IndataConfig(142) = 1)
 
-            CheckBox6.Checked = IIf(IndataConfig(128) = 1, True, False)
+            CheckBox6.Checked = (IndataConfig(128) = 1)
             EditConfig_16.CValue = IndataConfig(129)
         Catch ex As Exception
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")

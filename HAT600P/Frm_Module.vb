@@ -81,7 +81,7 @@ Public Class Frm_Module
             Call CheckBox1_CheckedChanged(Nothing, Nothing)
             ' Only the stored value 1 checks the box; any other value reads as unlocked.
             ' WriteValue stores 1 or 0.
-            Me.CheckBox2.Checked = IIf(Define.IndataConfig(241) = 1, True, False)
+            Me.CheckBox2.Checked = (Define.IndataConfig(241) = 1)
 
         Catch ex As Exception
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "提示")

@@ -24,7 +24,7 @@ Public Class Frm_Network
     Private Sub ReadValue()
         Try
             ' Only a stored 1 turns networking on; any other value reads as off.
-            CheckBox1.Checked = IIf(IndataConfig(276) = 1, True, False)
+            CheckBox1.Checked = (IndataConfig(276) = 1)
 
             ' Layout: 278-281 IP, 282-287 MAC, 288-291 subnet mask, 292-295 gateway, 296-299 DNS.
             ' The label order matches IpAddr1 to IpAddr4 in that order.

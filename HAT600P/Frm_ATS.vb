@@ -1,7 +1,7 @@
 Imports NorleNix
 
 Public Class Frm_ATS
-    Private Sub Frm_Timers_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_ATS_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If Not Common.frToggled() Then Exit Sub
         If Common.ReadValueFlag Then
             ReadValue()
@@ -13,7 +13,7 @@ Public Class Frm_ATS
     ''' <summary>
     ''' Closing the form always writes the control values back to the table.
     ''' </summary>
-    Private Sub Frm_Timers_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_ATS_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         WriteValue()
     End Sub
 
@@ -21,7 +21,7 @@ Public Class Frm_ATS
     ''' The combo items must be added before ReadValue. Setting SelectedIndex on an empty list
     ''' throws, and that aborts every later read.
     ''' </summary>
-    Private Sub Frm_Timers_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_ATS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Linguister()
         EditConfig_4.Visible = True
         EditConfig_5.Visible = True
@@ -63,10 +63,10 @@ Public Class Frm_ATS
 
             ' Same rule as ComboBox5_SelectedIndexChanged. When CheckBox3 is hidden it keeps its
             ' checked state, and that state is still written back.
-            CheckBox3.Visible = IIf(Define.IndataConfig(39) = 1, False, True)
-            CheckBox3.Checked = IIf(Define.IndataConfig(45) = 1, True, False)
-            CheckBox2.Checked = IIf(Define.IndataConfig(35) = 1, True, False)
-            CheckBox1.Checked = IIf(Define.IndataConfig(44) = 1, True, False)
+            CheckBox3.Visible = (Define.IndataConfig(39) <> 1)
+            CheckBox3.Checked = (Define.IndataConfig(45) = 1)
+            CheckBox2.Checked = (Define.IndataConfig(35) = 1)
+            CheckBox1.Checked = (Define.IndataConfig(44) = 1)
 
             EditConfig_1.CValue = Define.IndataConfig(36)
             EditConfig_2.CValue = Define.IndataConfig(37)
@@ -79,7 +79,7 @@ Public Class Frm_ATS
             EditConfig_6.CValue = Define.IndataConfig(57)
             EditConfig_7.CValue = Define.IndataConfig(58)
 
-            CheckBox5.Checked = IIf(Define.IndataConfig(66) = 1, True, False)
+            CheckBox5.Checked = (Define.IndataConfig(66) = 1)
             EditConfig_8.CValue = Define.IndataConfig(67)
 
             ' Slots 68/69 hold the start hour and minute, and 70/71 hold the stop hour and minute.
