@@ -290,14 +290,12 @@ Partial Public Class FrmMain
                 Select Case Define.InitValue(0)
                     Case "HAT600PBI", "HAT600PI", "HAT600PB", "HAT600P", "HAT600PS"
                         If Define.CurrentContr.SaveFile(ToolStripTextBox4.Text) = True Then
-                            ' 64 + 0 is MsgBoxStyle.Information with OkOnly; 48 + 0 on the failure
-                            ' branch is Exclamation with OkOnly.
-                            MsgBox(Common.Info(Parameter.info_Text.文件保存成功), 64 + 0, Common.Info(Parameter.info_Text.保存))
+                            MsgBox(Common.Info(Parameter.info_Text.文件保存成功), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Common.Info(Parameter.info_Text.保存))
                         Else
                             ToolStripTextBox4.Text = ""
                             ToolStripLabel4.Visible = False
                             ToolStripTextBox4.Visible = False
-                            MsgBox(Common.Info(Parameter.info_Text.文件保存失败), 48 + 0, Common.Info(Parameter.info_Text.警告))
+                            MsgBox(Common.Info(Parameter.info_Text.文件保存失败), MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Common.Info(Parameter.info_Text.警告))
                         End If
                     Case Else
                         If (Define.CurrentContr.SaveFile(ToolStripTextBox4.Text)) Then
